@@ -1,0 +1,3 @@
+' Stands in for DevExpress.
+Namespace DevExpress.Utils
+End Namespace
