@@ -62,8 +62,78 @@ FROM " & SirketName & "..MUHHAR WITH(NOLOCK) ORDER BY MUHHARSIRANO"
 
     End Sub
 
-    Private Sub btnYeniMuhasebeFis_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnYeniMuhasebeFis.ItemClick
+    Private Sub btnYeniMuhasebeFis_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnYeniMuhasebeFis.ItemClick, btnSeciliHesabaYeniFis.ItemClick
+        Try
+            Dim Frm As New FrmMuhFisTipList
+            If Frm.ShowDialog() = DialogResult.OK Then
+                Dim FrmMuhFis As New FrmMuhasebeFis
+                FrmMuhFis.Yeni(Frm.Result(0).FisTipNo, ObredexCommon.Obredex.Enums.Moduller.Muhasebe)
+                ' The selected-account item puts the focused line's account on the first line.
+                If e.Item.Name = btnSeciliHesabaYeniFis.Name AndAlso GridViewMuhFisKalemListesi.FocusedRowHandle >= 0 Then
+                    FrmMuhFis.GridViewMuhFisKalemleri.FocusedRowHandle = 0
+                    FrmMuhFis.Getir(GridViewMuhFisKalemListesi.GetFocusedRowCellValue("MUHHARMUHKOD").ToString.Trim)
+                End If
+                FrmMuhFis.Show()
+            End If
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
 
+    Private Sub btnYeniMusahebeKarti_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnYeniMusahebeKarti.ItemClick
+        Try
+            Dim FrmMuhKart As New FrmMuhasebeKarti
+            FrmMuhKart.YeniMuhasebeHesap()
+            FrmMuhKart.Show()
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Opens the focused line's voucher; in dialog mode returns its reference number instead.
+    ''' </summary>
+    Private Sub btnDuzenle_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnDuzenle.ItemClick
+        Try
+            If GridViewMuhFisKalemListesi.FocusedRowHandle >= 0 Then
+                Dim FisRefNo As Integer = GridViewMuhFisKalemListesi.GetFocusedRowCellValue("MUHHARREFNO").ToString()
+                If FormDialog = True Then
+                    Result.Add(New IResult With {.FisRefNo = FisRefNo})
+                    Me.DialogResult = DialogResult.OK
+                    Exit Sub
+                End If
+                Dim Frm As New FrmMuhasebeFis
+                Frm.Eski(FisRefNo)
+                Frm.ShowDialog()
+            End If
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub btnYenile_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnYenile.ItemClick
+        Try
+            Liste()
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub btnDisaVer_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnDisaVer.ItemClick
+        Try
+            Dim Frm As New ObredexForms.FrmExport(GridViewMuhFisKalemListesi, "Muhasebe Kalem Listesi")
+            Frm.ShowDialog()
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
+    End Sub
+
+    Private Sub btnKapat_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnKapat.ItemClick
+        Try
+            Me.Close()
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
     End Sub
 
 

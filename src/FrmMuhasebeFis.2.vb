@@ -213,9 +213,14 @@ Partial Public Class FrmMuhasebeFis
 
     Private Sub Txtmuhfisdovtur_ButtonClick(sender As System.Object, e As DevExpress.XtraEditors.Controls.ButtonPressedEventArgs) Handles txtmuhfisdovtur.ButtonClick
         Try
-            Dim Frm As New FrmListDovizTur()
-            If Frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                txtmuhfisdovtur.Text = Frm.Result.Item(0).DovTurKod
+            ' Button 0 opens the currency type list. Button 1 applies the header type to all lines.
+            If e.Button.Index = 0 Then
+                Dim Frm As New FrmListDovizTur()
+                If Frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                    txtmuhfisdovtur.Text = Frm.Result.Item(0).DovTurKod
+                End If
+            ElseIf e.Button.Index = 1 Then
+                Degistir(sender)
             End If
         Catch ex As Exception
             Msg.Hata(ex)
@@ -327,10 +332,10 @@ Partial Public Class FrmMuhasebeFis
                     If EskiMuhKod <> "" Then
                         Getir(EskiMuhKod)
                     End If
-                    ' If the typed text fails the Controls check, the cell is cleared without
+                    ' If the code found fails the Controls check, the cell is cleared without
                     ' re-triggering the lookup. The editor then reopens on the first visible
                     ' column.
-                    If Muhasebe.Muhasebe(deger) = False Then
+                    If Muhasebe.Muhasebe(EskiMuhKod) = False Then
                         YanBekle = True
                         GridViewMuhFisKalemleri.SetRowCellValue(e.RowHandle, "MUHHARMUHKOD", Nothing)
                         YanBekle = False

@@ -10,7 +10,7 @@ Imports DevExpress.XtraBars
 Partial Public Class FrmMuhasebeFis
     Inherits DevExpress.XtraBars.Ribbon.RibbonForm
 
-    Private Sub btnKaydet_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKaydet.ItemClick
+    Private Sub btnKaydet_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKaydet.ItemClick, btnKaydetYeni.ItemClick
         Try
             ' Totals are recomputed first because the balance check below reads txtborctop and
             ' txtalacaktop, not the grid rows. Skipping this would compare stale totals.
@@ -23,10 +23,9 @@ Partial Public Class FrmMuhasebeFis
             GridViewMuhFisKalemleri.ClearFindFilter()
             GridViewMuhFisKalemleri.Focus()
             XtraTabControl1.SelectedTabPage = tabFisBilgileri
-            ' Saving is allowed only when the voucher level is strictly below the user's level, so
-            ' an equal level is refused. Empty or non-numeric text makes CInt throw, and the outer
-            ' Catch reports it.
-            If (CInt(txtMuhFisSevNo.Text) < Islemler.KulSevNo) Then
+            ' Saving is allowed only when the voucher level is not above the user's level. Empty or
+            ' non-numeric text makes CInt throw, and the outer Catch reports it.
+            If (CInt(txtMuhFisSevNo.Text) <= Islemler.KulSevNo) Then
             Else
                 Msg.Mesaj("Kullanıcı Seviye Hatası ...", True)
                 Exit Sub
@@ -221,7 +220,7 @@ Partial Public Class FrmMuhasebeFis
                 ' After a successful save, the btnKaydetYeni item also asks for a voucher type and
                 ' reopens the form as a new voucher of that type.
                 If e.Item.Name = btnKaydetYeni.Name Then
-                    Dim Yeni As New FrmBankaFisTipList
+                    Dim Yeni As New FrmMuhFisTipList
                     If Yeni.ShowDialog = System.Windows.Forms.DialogResult.OK Then
                         Me.Yeni(Yeni.Result(0).FisTipNo, Obredex.Enums.Moduller.MuhasebeModul)
                     End If

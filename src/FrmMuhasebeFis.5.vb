@@ -60,16 +60,27 @@ Partial Public Class FrmMuhasebeFis
 
     End Sub
 
-    Private Sub btnKaydetYeni_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnKaydetYeni.ItemClick
-
-    End Sub
-
-
     Private Sub Btnsil_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnsil.ItemClick
         Try
-
+            ' A voucher not yet saved has nothing to delete.
+            If txtmuhfisrefno.Text.Trim = "" Or txtmuhfisrefno.Text.Trim = "0" Then Exit Sub
+            If Msg.Sor("Fiş Silinecek, Emin misiniz ...", True) <> Windows.Forms.DialogResult.OK Then Exit Sub
+            If Baglan.State = ConnectionState.Closed Then Baglan.Open()
+            ' Header, lines and log row go together in one transaction.
+            Dim Komut As New SqlCommand With {.Connection = Baglan}
+            Komut.Transaction = Baglan.BeginTransaction
+            Try
+                Dim Muhasebe As New Obredex.Data.Eta.Manage.ManageMuhasebe(Komut, Islemler.MasterName, Islemler.KulKod)
+                Muhasebe.SilMuhasebeFis(CInt(txtmuhfisrefno.Text.Trim))
+                Komut.Transaction.Commit()
+            Catch ex As Exception
+                Komut.Transaction.Rollback()
+                Throw
+            End Try
+            Bekle = False
+            Yeni(TipGenel.MUHGENFTNO, Enums.Moduller.Muhasebe)
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -301,7 +312,13 @@ Partial Public Class FrmMuhasebeFis
     End Sub
 
     Private Sub btnyazdir_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnyazdir.ItemClick
-
+        Try
+            If txtmuhfisrefno.Text.ToString.Trim = "" Or txtmuhfisrefno.Text.ToString.Trim = "0" Then Exit Sub
+            Dim Frm As New FrmListDizaynTip(Enums.Design.Moduller.Muhasebe, txtmuhfisrefno.Text.Trim(), "", "")
+            Frm.ShowDialog()
+        Catch ex As Exception
+            Msg.Hata(ex)
+        End Try
     End Sub
 
     Private Sub btnkayitbil_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnkayitbil.ItemClick
