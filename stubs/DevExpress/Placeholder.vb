@@ -1,3 +1,0 @@
-' Stands in for DevExpress.
-Namespace DevExpress.Utils
-End Namespace
