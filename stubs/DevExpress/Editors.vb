@@ -295,7 +295,10 @@ Namespace DevExpress.XtraEditors
                                              picked = True
                                          End Sub
             AddHandler cal.MouseUp, Sub()
-                                        If picked Then dd.Close() : Box.Focus()
+                                        If picked Then BeginInvoke(New Action(Sub()
+                                                                                  dd.Close()
+                                                                                  Box.Focus()
+                                                                              End Sub))
                                     End Sub
         End Sub
     End Class
