@@ -334,8 +334,9 @@ Partial Public Class FrmMuhasebeFis
     End Sub
 
     ''' <summary>
-    ''' The navigation and record-info buttons are enabled only while a voucher number other than ""
-    ''' or "0" is shown. This keeps previous and next from comparing against an empty reference.
+    ''' The navigation, record-info, delete and print buttons are enabled only while a voucher
+    ''' number other than "" or "0" is shown. This keeps previous and next from comparing against
+    ''' an empty reference.
     ''' </summary>
     Private Sub txtmuhfisrefno_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtmuhfisrefno.TextChanged
         Try
@@ -344,12 +345,16 @@ Partial Public Class FrmMuhasebeFis
                 btnonceki.Enabled = False
                 btnsonraki.Enabled = False
                 btnkayitbil.Enabled = False
+                btnsil.Enabled = False
+                btnyazdir.Enabled = False
                 btnilk.Enabled = False
                 btnson.Enabled = False
             Else
                 btnonceki.Enabled = True
                 btnsonraki.Enabled = True
                 btnkayitbil.Enabled = True
+                btnsil.Enabled = True
+                btnyazdir.Enabled = True
                 btnilk.Enabled = True
                 btnson.Enabled = True
             End If
