@@ -93,9 +93,15 @@ Namespace DevExpress.XtraBars
 
         Private Sub Update()
             For Each t In _shown
-                t.Text = _caption : t.Enabled = _enabled : t.Visible = _visible
+                t.Text = ShownText() : t.Enabled = _enabled : t.Visible = _visible
             Next
         End Sub
+
+        ''' <summary>The caption; an item without one (an icon-only item, images being placeholders) shows its shortcut.</summary>
+        Private Function ShownText() As String
+            If _caption <> "" OrElse ItemShortcut Is Nothing Then Return _caption
+            Return ItemShortcut.Key.ToString().Replace(", ", "+")
+        End Function
 
         ''' <summary>Makes a button (or menu entry) for this item.</summary>
         Friend Overridable Function CreateToolItem(inMenu As Boolean, large As Boolean) As ToolStripItem
@@ -108,9 +114,8 @@ Namespace DevExpress.XtraBars
             t.Name = Name : t.Tag = Me
             t.Image = If(large AndAlso ImageOptions.LargeImage IsNot Nothing, ImageOptions.LargeImage, ImageOptions.Image)
             If large Then t.TextImageRelation = TextImageRelation.ImageAboveText
-            If ItemShortcut IsNot Nothing AndAlso ItemShortcut.Key <> Keys.None Then t.ToolTipText = _caption & " (" & ItemShortcut.Key.ToString() & ")"
             _shown.Add(t)
-            t.Text = _caption : t.Enabled = _enabled : t.Visible = _visible
+            t.Text = ShownText() : t.Enabled = _enabled : t.Visible = _visible
             Return t
         End Function
 

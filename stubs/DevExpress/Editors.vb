@@ -64,31 +64,40 @@ Namespace DevExpress.XtraEditors
                 Return If(Box Is Nothing, MyBase.Text, Box.Text)
             End Get
             Set(value As String)
-                If Box Is Nothing Then MyBase.Text = value Else Box.Text = value
+                If Box Is Nothing Then
+                    MyBase.Text = value
+                ElseIf Box.Text <> If(value, "") Then
+                    Box.Text = value
+                ElseIf SetValue(TextToValue(Box.Text)) Then
+                    OnTextChanged(EventArgs.Empty)
+                End If
             End Set
         End Property
 
+        ''' <summary>The editor's value; its text shows it. A change raises EditValueChanged and TextChanged (as typing does).</summary>
         Public Property EditValue As Object
             Get
                 Return _value
             End Get
             Set(value As Object)
                 value = Normalize(value)
+                Dim before = Box.Text
                 _sync = True
                 Try
                     Box.Text = ValueToText(value)
                 Finally
                     _sync = False
                 End Try
-                SetValue(value)
+                If SetValue(value) AndAlso Box.Text = before Then OnTextChanged(EventArgs.Empty)
             End Set
         End Property
 
-        Private Sub SetValue(v As Object)
-            If Object.Equals(v, _value) Then Return
+        Private Function SetValue(v As Object) As Boolean
+            If Object.Equals(v, _value) Then Return False
             _value = v
             OnEditValueChanged(EventArgs.Empty)
-        End Sub
+            Return True
+        End Function
 
         Protected Overridable Sub OnEditValueChanged(e As EventArgs)
             RaiseEvent EditValueChanged(Me, e)
@@ -176,12 +185,17 @@ Namespace DevExpress.XtraEditors
         Protected Overridable Sub ProcessEditorKey(e As KeyEventArgs)
         End Sub
 
-        ''' <summary>Shows content in a drop-down under the editor.</summary>
-        Protected Function ShowPopup(content As Control) As ToolStripDropDown
-            Dim dd As New ToolStripDropDown With {.Padding = Padding.Empty, .AutoSize = False, .Size = content.Size + New Size(2, 2), .Font = Font}
-            dd.Items.Add(New ToolStripControlHost(content) With {.AutoSize = False, .Size = content.Size, .Margin = Padding.Empty, .Padding = Padding.Empty})
-            dd.Show(Me, New Point(0, Height))
-            Return dd
+        ''' <summary>Shows content in a borderless window under the editor (Escape or leaving it closes it).</summary>
+        Protected Function ShowPopup(content As Control) As Form
+            Dim pf As New Form With {.FormBorderStyle = FormBorderStyle.None, .ShowInTaskbar = False, .StartPosition = FormStartPosition.Manual,
+                                     .Location = PointToScreen(New Point(0, Height)), .ClientSize = content.Size, .KeyPreview = True}
+            pf.Controls.Add(content)
+            AddHandler pf.Deactivate, Sub() pf.Close()
+            AddHandler pf.KeyDown, Sub(s, e)
+                                       If e.KeyCode = Keys.Escape Then pf.Close()
+                                   End Sub
+            pf.Show(FindForm())
+            Return pf
         End Function
     End Class
 
@@ -288,18 +302,12 @@ Namespace DevExpress.XtraEditors
         Protected Overrides Sub OnButtonPressed(button As EditorButton)
             Dim cal As New MonthCalendar With {.MaxSelectionCount = 1, .Font = SystemFonts.MenuFont}
             If TypeOf EditValue Is Date Then cal.SetDate(CDate(EditValue))
-            Dim dd = ShowPopup(cal)
-            Dim picked = False
+            Dim pf = ShowPopup(cal)
             AddHandler cal.DateSelected, Sub(s, e)
                                              EditValue = e.Start
-                                             picked = True
+                                             pf.Close()
+                                             Box.Focus()
                                          End Sub
-            AddHandler cal.MouseUp, Sub()
-                                        If picked Then BeginInvoke(New Action(Sub()
-                                                                                  dd.Close()
-                                                                                  Box.Focus()
-                                                                              End Sub))
-                                    End Sub
         End Sub
     End Class
 
@@ -338,10 +346,10 @@ Namespace DevExpress.XtraEditors
             Dim lb As New ListBox With {.IntegralHeight = False, .Width = Math.Max(Width, 120), .Font = Font}
             lb.Height = Math.Min(240, Math.Max(1, entries.Count) * lb.ItemHeight + 6)
             For Each e In entries : lb.Items.Add(e.Value) : Next
-            Dim dd = ShowPopup(lb)
+            Dim pf = ShowPopup(lb)
             Dim choose = Sub()
                              If lb.SelectedIndex >= 0 Then EditValue = entries(lb.SelectedIndex).Key
-                             dd.Close()
+                             pf.Close()
                              Box.Focus()
                          End Sub
             AddHandler lb.MouseClick, Sub() choose()
