@@ -56,11 +56,7 @@ Namespace ObredexForms
         ''' </summary>
         Public Sub DisaVer(ByVal Dosya As String)
             Dim Ayrac As String = If(Path.GetExtension(Dosya).ToLowerInvariant = ".csv", CultureInfo.CurrentCulture.TextInfo.ListSeparator, vbTab)
-            Dim Kolonlar As New List(Of GridColumn)
-            For Each Kolon As GridColumn In View.Columns
-                If Kolon.Visible AndAlso Kolon.VisibleIndex >= 0 Then Kolonlar.Add(Kolon)
-            Next
-            Kolonlar.Sort(Function(a, b) a.VisibleIndex.CompareTo(b.VisibleIndex))
+            Dim Kolonlar As List(Of GridColumn) = View.VisibleColumns
 
             Dim Metin As New StringBuilder
             Metin.AppendLine(String.Join(Ayrac, Kolonlar.Select(Function(k) Alan(If(k.Caption = "", k.FieldName, k.Caption), Ayrac))))

@@ -14,10 +14,7 @@ Namespace ObredexForms
             Islemler.Command.Parameters.AddRange(Parametreler)
             Islemler.Command.CommandText = Sql
             Try
-                Dim Dt As New DataTable
-                Dim Sda As New SqlDataAdapter(Islemler.Command)
-                Sda.Fill(Dt)
-                Return Dt
+                Return Obredex.Data.DataFill.Datatable(Islemler.Command)
             Finally
                 Islemler.Command.Parameters.Clear()
             End Try
