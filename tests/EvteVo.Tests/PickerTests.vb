@@ -19,7 +19,7 @@ Public Class PickerTests
     <Fact>
     Public Sub MuhasebeListesiAramaylaSuzulurVeEnterSatiriDondurur()
         Dim Frm As New EvteVo.FrmListMuhasebe(True)
-        Frm.Controls.Find("txtkod", True)(0).Text = "120"
+        Frm.txtkod.Text = "120"
         Frm.Show()
         Dim View As GridView = CType(Izgara(Frm).MainView, GridView)
         Assert.Equal(2, View.RowCount)
@@ -52,16 +52,15 @@ Public Class PickerTests
         Dim Frm As New EvteVo.FrmMuhasebeKarti
         Frm.YeniMuhasebeHesap()
         Frm.Show()
-        Dim Kaydet = CType(GetType(EvteVo.FrmMuhasebeKarti).GetProperty("btnKaydet", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Frm), DevExpress.XtraBars.BarItem)
-        Frm.Controls.Find("txtmuhkod", True)(0).Text = "100"
-        Frm.Controls.Find("txtmuhadi", True)(0).Text = "BAŞKA KASA"
-        Kaydet.PerformClick()
+        Frm.txtmuhkod.Text = "100"
+        Frm.txtmuhadi.Text = "BAŞKA KASA"
+        Frm.btnKaydet.PerformClick()
         Assert.Contains("Zaten Var", Mesajlar.Last())
         Assert.True(Frm.Visible)
         Assert.Equal("KASA", Sorgu("SELECT MUHADI1 FROM $MUHHESAP WHERE MUHKOD='100'").Rows(0)(0).ToString)
 
-        Frm.Controls.Find("txtmuhkod", True)(0).Text = "770"
-        Kaydet.PerformClick()
+        Frm.txtmuhkod.Text = "770"
+        Frm.btnKaydet.PerformClick()
         Assert.Equal(1, Sorgu("SELECT MUHKOD FROM $MUHHESAP WHERE MUHKOD='770'").Rows.Count)
     End Sub
 
