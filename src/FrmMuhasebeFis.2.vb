@@ -277,7 +277,7 @@ Partial Public Class FrmMuhasebeFis
         Try
             Dim column As String = e.Column.FieldName
             Dim deger As String = e.Value.ToString
-            Bekle = False
+            Bekle = True
             Select Case column
                 Case "MUHHARMUHKOD"
 

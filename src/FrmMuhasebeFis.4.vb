@@ -371,7 +371,7 @@ Partial Public Class FrmMuhasebeFis
     End Sub
     ''' <summary>
     ''' Tahsil hides GridColumn3 and Tediye hides GridColumn4, and both show the cash fields. Mahsup
-    ''' leaves the layout as it is.
+    ''' shows both columns and leaves the cash fields as they are.
     ''' </summary>
     Sub Gizle(ByVal TipCins As MuhCins)
         Try
@@ -394,7 +394,10 @@ Partial Public Class FrmMuhasebeFis
                 lblKasaKodu.Visible = True
                 lblKasaAdi.Visible = True
             ElseIf TipCins = MuhCins.Mahsup Then
-
+                GridColumn4.Visible = True
+                GridColumn4.OptionsColumn.ShowInCustomizationForm = True
+                GridColumn3.Visible = True
+                GridColumn3.OptionsColumn.ShowInCustomizationForm = True
             Else
                 ' Any other type clears and hides the cash fields, so no old cash code remains,
                 ' and it shows both columns.

@@ -10,14 +10,17 @@ Public Module Program
     Public Sub Main(ByVal args As String())
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
+        Dim Frm As Form
         Try
             Baslat(My.Settings.ConnectionString, My.Settings.SirketName, My.Settings.MasterName, My.Settings.KulKod, My.Settings.LayoutPath)
+            Frm = AnaForm(args)
         Catch ex As Exception
             Dim Msg As New Obredex.Editors.Messages
             Msg.Hata(ex)
             Exit Sub
         End Try
-        Application.Run(AnaForm(args))
+        ' A form may close itself while it is made (Escape in the ledger's account picker).
+        If Not Frm.IsDisposed Then Application.Run(Frm)
     End Sub
 
     ''' <summary>

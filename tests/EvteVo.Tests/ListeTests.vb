@@ -173,6 +173,8 @@ Public Class ListeTests
         ' The sub-accounts switch is on when the ledger opens.
         Assert.Equal({-30.5D, 19.5D, 119.75D}, Bakiyeler(Frm))
         Assert.Equal("120.01", Frm.GridView1.GetRowCellValue(1, "MUHHARMUHKOD").ToString.Trim)
+        ' Issue 12.4: "Fiş No" shows each line's voucher number.
+        Assert.Equal({"2", "3", "1"}, Enumerable.Range(0, 3).Select(Function(r) Frm.GridView1.GetRowCellValue(r, "MUHHARNO").ToString.Trim).ToArray)
         Assert.Equal("120", Frm.txtmuhkod.Text)
         Assert.Equal("ALICILAR", Frm.txtmuhadi.Text)
         Assert.Equal(150.25D.ToString("N2"), Frm.txtborctop.Text)
@@ -233,5 +235,23 @@ Public Class ListeTests
         Assert.Equal("100", Fis.GridViewMuhFisKalemleri.GetRowCellValue(0, "MUHHARMUHKOD").ToString.Trim)
         Assert.Equal(150.25D, CDec(Fis.GridViewMuhFisKalemleri.GetRowCellValue(0, "MUHHARBORC")))
         Assert.Empty(Mesajlar)
+    End Sub
+
+    ''' <summary>Issue 12.3: Main shows a bad argument's error and runs no form that closed itself.</summary>
+    <Fact>
+    Public Sub MainHatayiGosterirKapananFormuCalistirmaz()
+        EvteVo.My.MySettings.Default("ConnectionString") = Islemler.Command.Connection.ConnectionString
+        EvteVo.Program.Main({"FrmMuhasebeFis", "abc"})
+        Assert.Single(Mesajlar)
+        ' Escape in the ledger's account picker.
+        Dim Kapat As EventHandler = Sub()
+                                        For Each F In Application.OpenForms.OfType(Of EvteVo.FrmListMuhasebe)().Where(Function(x) x.Visible).ToList()
+                                            Tus(F.GridControl1, Keys.Escape)
+                                        Next
+                                    End Sub
+        AddHandler Application.Idle, Kapat
+        EvteVo.Program.Main({"FrmRprMuhMuavin"})
+        RemoveHandler Application.Idle, Kapat
+        Assert.Single(Mesajlar)
     End Sub
 End Class

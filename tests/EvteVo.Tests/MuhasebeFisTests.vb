@@ -169,6 +169,18 @@ Public Class MuhasebeFisTests
         Assert.Equal(0D, CDec(Tahsil.txtborcfark.EditValue))
         Assert.Equal(0D, CDec(Tahsil.txtalacakfark.EditValue))
         Assert.Empty(Mesajlar)
+
+        ' Issue 12.1: Tahsil hides Borç, Mahsup shows it again, in one form and in the next one.
+        Dim Borc As Func(Of EvteVo.FrmMuhasebeFis, Boolean) = Function(F) F.GridViewMuhFisKalemleri.Columns("MUHHARBORC").Visible
+        Assert.False(Borc(Tahsil))
+        For Each Tip As Integer In {1, 2, 1}
+            Tahsil.Yeni(Tip, Moduller.Muhasebe)
+            Assert.Equal(Tip = 1, Borc(Tahsil))
+            Assert.True(Tahsil.GridViewMuhFisKalemleri.Columns("MUHHARALACAK").Visible)
+        Next
+        Tahsil.Yeni(2, Moduller.Muhasebe)
+        Tahsil.Close()
+        Assert.True(Borc(Yeni(1)))
     End Sub
 
     <Fact>
@@ -289,7 +301,16 @@ Public Class MuhasebeFisTests
         Assert.Equal("4", Frm.txtmuhfisrefno.Text)
         Assert.Equal(400D, CDec(Frm.txtborctop.EditValue))
 
-        ' Unsaved edits: a declined question keeps the voucher.
+        ' Unsaved edits, in a line (issue 12.2) or in the header: a declined question keeps the voucher.
+        Yaz(Frm, 0, "MUHHARACIKLAMA", "Y")
+        Cevap = DialogResult.Cancel
+        Frm.btnilk.PerformClick()
+        Assert.Equal(New Messages().AskAdd, Mesajlar.Last())
+        Assert.Equal("4", Frm.txtmuhfisrefno.Text)
+        Frm.Close()
+        Assert.Equal(New Messages().AskCloseSave, Mesajlar.Last())
+        Assert.False(Frm.IsDisposed)
+        Frm.Eski(4)
         Frm.txtmuhfisozkod1.Text = "X"
         Cevap = DialogResult.Cancel
         Frm.btnilk.PerformClick()

@@ -14,8 +14,7 @@ Namespace ObredexCommon.Obredex.Editors
 
         Private ReadOnly Klasor As String
         Private ReadOnly Kullanici As String
-        ' The key each view was last restored under: a view given a new key (another voucher
-        ' type on the same form) first saves its layout under the old one.
+        ' The key each view was last restored under; the layout is kept under it when the form closes.
         Private ReadOnly Anahtarlar As New Dictionary(Of GridView, String)
 
         Public Sub New(path As String, user As String)
@@ -26,14 +25,9 @@ Namespace ObredexCommon.Obredex.Editors
         Public Sub EventObject(view As GridView, key As String)
             If String.IsNullOrEmpty(Klasor) OrElse view Is Nothing Then Exit Sub
             Dim eski As String = Nothing
-            If Anahtarlar.TryGetValue(view, eski) Then
-                If eski = key Then Exit Sub
-                Kaydet(view, eski)
-                Anahtarlar(view) = key
-            Else
-                Anahtarlar(view) = key
-                KapanistaKaydet(view)
-            End If
+            If Anahtarlar.TryGetValue(view, eski) AndAlso eski = key Then Exit Sub
+            If eski Is Nothing Then KapanistaKaydet(view)
+            Anahtarlar(view) = key
             Yukle(view, key)
         End Sub
 

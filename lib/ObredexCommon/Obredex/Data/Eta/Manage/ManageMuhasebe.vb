@@ -69,6 +69,8 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
                     har.MUHHARREFNO = fis.MUHFISREFNO
                     ' A line without a date belongs to the voucher's date (the ledger's periods follow it).
                     If har.MUHHARTAR <= Convert.BosTarih Then har.MUHHARTAR = fis.MUHFISTAR
+                    ' Likewise a line without a number carries its voucher's number (the ledger's "Fiş No").
+                    If If(har.MUHHARNO, "").Trim = "" Then har.MUHHARNO = fis.MUHFISNO
                     If har.MUHHARBATIPI = Enums.Eta.Gcflag.Borc Then borc += har.MUHHARTUTAR
                     If har.MUHHARBATIPI = Enums.Eta.Gcflag.Alacak Then alacak += har.MUHHARTUTAR
                     Ekle("MUHHAR", har)
