@@ -11,11 +11,11 @@ Public Class ListeTests
     Inherits Ortam
 
     ''' <summary>Saves a voucher as the voucher form does (ManageMuhasebe in a transaction); Satirlar are code, type (1 debit, 2 credit), amount.</summary>
-    Private Function Kaydet(Tarih As Date, Satirlar As Object(), Optional Kaynak As Moduller = Moduller.Muhasebe, Optional RefNo As Integer = 0, Optional Kullanici As String = "ADMIN") As Integer
+    Private Function Kaydet(Tarih As Date, Satirlar As Object(), Optional Kaynak As Moduller = Moduller.Muhasebe, Optional RefNo As Integer = 0, Optional Kullanici As String = "ADMIN", Optional YevNo As String = "") As Integer
         Using Baglan As New SqlConnection(Islemler.Command.Connection.ConnectionString)
             Baglan.Open()
             Dim Komut As New SqlCommand With {.Connection = Baglan, .Transaction = Baglan.BeginTransaction}
-            Dim Fis As New MUHFIS With {.MUHFISREFNO = RefNo, .MUHFISTAR = Tarih, .MUHFISCINSI = 1, .MUHFISKAYNAK = Kaynak, .MUHFISISYKOD = "01", .MUHFISHAZKOD = Kullanici, .MUHFISSEVNO = 1}
+            Dim Fis As New MUHFIS With {.MUHFISREFNO = RefNo, .MUHFISTAR = Tarih, .MUHFISCINSI = 1, .MUHFISKAYNAK = Kaynak, .MUHFISISYKOD = "01", .MUHFISHAZKOD = Kullanici, .MUHFISSEVNO = 1, .MUHFISYEVNO = YevNo}
             For i As Integer = 0 To Satirlar.Length - 1 Step 3
                 Fis.MUHHARLIST.Add(New MUHHAR With {.MUHHARSIRANO = i \ 3 + 1, .MUHHARMUHKOD = Satirlar(i), .MUHHARBATIPI = Satirlar(i + 1), .MUHHARTUTAR = Satirlar(i + 2)})
             Next
@@ -165,9 +165,9 @@ Public Class ListeTests
 
     <Fact>
     Public Sub MuavinTarihSirasiylaYuruyenBakiyeVeToplamlarGosterir()
-        Kaydet(#2024-03-10#, {"120", 1, 100.25D, "600", 2, 100.25D})
-        Kaydet(#2024-03-01#, {"600", 1, 30.5D, "120", 2, 30.5D})
-        Kaydet(#2024-03-05#, {"120.01", 1, 50D, "600", 2, 50D})
+        Kaydet(#2024-03-10#, {"120", 1, 100.25D, "600", 2, 100.25D}, YevNo:="11")
+        Kaydet(#2024-03-01#, {"600", 1, 30.5D, "120", 2, 30.5D}, YevNo:="12")
+        Kaydet(#2024-03-05#, {"120.01", 1, 50D, "600", 2, 50D}, YevNo:="13")
         Dim Frm As New EvteVo.FrmRprMuhMuavin("120")
         Frm.Show()
         ' The sub-accounts switch is on when the ledger opens.
@@ -175,6 +175,8 @@ Public Class ListeTests
         Assert.Equal("120.01", Frm.GridView1.GetRowCellValue(1, "MUHHARMUHKOD").ToString.Trim)
         ' Issue 12.4: "Fiş No" shows each line's voucher number.
         Assert.Equal({"2", "3", "1"}, Enumerable.Range(0, 3).Select(Function(r) Frm.GridView1.GetRowCellValue(r, "MUHHARNO").ToString.Trim).ToArray)
+        ' Issue 15: "Yevmiye No" shows each line's voucher yevmiye number.
+        Assert.Equal({"12", "13", "11"}, Enumerable.Range(0, 3).Select(Function(r) Frm.GridView1.GetRowCellValue(r, "MUHHARYEVNO").ToString).ToArray)
         Assert.Equal("120", Frm.txtmuhkod.Text)
         Assert.Equal("ALICILAR", Frm.txtmuhadi.Text)
         Assert.Equal(150.25D.ToString("N2"), Frm.txtborctop.Text)

@@ -63,7 +63,7 @@ Public Class ObredexCommonTests
         Assert.Equal(250.5D, CDec(Baslik("MUHFISBORCTOP")))
         Assert.Equal(250.5D, CDec(Baslik("MUHFISALACAKTOP")))
         Dim Tarihler As DataTable = Sorgu("SELECT MUHHARTAR FROM $MUHHAR WHERE MUHHARREFNO = " & RefNo & " ORDER BY MUHHARSIRANO")
-        Assert.Equal({#2024-03-15#, #2024-03-15#, #2024-03-10#}, Tarihler.Rows.Cast(Of DataRow).Select(Function(r) CDate(r(0))).ToArray())
+        Assert.Equal({#2024-03-15#, #2024-03-15#, #2024-03-15#}, Tarihler.Rows.Cast(Of DataRow).Select(Function(r) CDate(r(0))).ToArray())
 
         Dim Kayit As DataTable = Sorgu("SELECT * FROM $SIRKETLOG WHERE SIRLOGKYTREFNO = " & RefNo)
         Assert.Equal(1, Kayit.Rows.Count)
@@ -83,18 +83,27 @@ Public Class ObredexCommonTests
         Dim IlkLog As DataRow = Sorgu("SELECT SIRLOGILKTAR FROM $SIRKETLOG").Rows(0)
         Threading.Thread.Sleep(1100)
 
-        Dim Duzelt = Kaydet("MEHMET", Fis(Ilk.RefNo, 1, Ilk.EvrakNo, #2024-03-16#,
-            Har("120", Eta.Gcflag.Borc, 70), Har("320", Eta.Gcflag.Alacak, 70)))(0)
+        ' The lines hold what they were loaded with; the header gets a new date, number and yevmiye number.
+        Dim Kalemler() As ModelMuhasebeGrup.MUHHAR = {Har("120", Eta.Gcflag.Borc, 70), Har("320", Eta.Gcflag.Alacak, 70)}
+        For Each Kalem In Kalemler
+            Kalem.MUHHARTAR = #2024-03-15#
+            Kalem.MUHHARNO = Ilk.EvrakNo
+            Kalem.MUHHARYEVNO = 11
+        Next
+        Dim Yeni = Fis(Ilk.RefNo, 1, "22", #2024-03-16#, Kalemler)
+        Yeni.MUHFISYEVNO = "15"
+        Dim Duzelt = Kaydet("MEHMET", Yeni)(0)
         Assert.Equal(Ilk.RefNo, Duzelt.RefNo)
-        Assert.Equal(Ilk.EvrakNo, Duzelt.EvrakNo)
+        Assert.Equal("22", Duzelt.EvrakNo)
 
         Dim Baslik As DataTable = Sorgu("SELECT MUHFISTAR, MUHFISBORCTOP, MUHFISALACAKTOP FROM $MUHFIS")
         Assert.Equal(1, Baslik.Rows.Count)
         Assert.Equal(#2024-03-16#, CDate(Baslik.Rows(0)("MUHFISTAR")))
         Assert.Equal(70D, CDec(Baslik.Rows(0)("MUHFISBORCTOP")))
         Assert.Equal(70D, CDec(Baslik.Rows(0)("MUHFISALACAKTOP")))
-        Dim Kalemler As DataTable = Sorgu("SELECT MUHHARMUHKOD FROM $MUHHAR ORDER BY MUHHARSIRANO")
-        Assert.Equal({"120", "320"}, Kalemler.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim).ToArray())
+        Dim Satirlar As DataTable = Sorgu("SELECT MUHHARMUHKOD, MUHHARTAR, MUHHARNO, MUHHARYEVNO FROM $MUHHAR ORDER BY MUHHARSIRANO")
+        Assert.Equal({"120:2024-03-16:22:15", "320:2024-03-16:22:15"}, Satirlar.Rows.Cast(Of DataRow).Select(Function(r) r(0).ToString.Trim & ":" &
+            CDate(r(1)).ToString("yyyy-MM-dd") & ":" & r(2).ToString.Trim & ":" & r(3).ToString).ToArray())
 
         Dim Kayit As DataTable = Sorgu("SELECT * FROM $SIRKETLOG")
         Assert.Equal(1, Kayit.Rows.Count)

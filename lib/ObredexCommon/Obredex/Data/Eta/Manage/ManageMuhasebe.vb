@@ -64,19 +64,20 @@ Namespace ObredexCommon.Obredex.Data.Eta.Manage
                 End If
                 If If(fis.MUHFISNO, "").Trim = "" Then fis.MUHFISNO = SiradakiEvrakNo(fis.MUHFISCINSI)
 
+                Dim yevNo As Integer = 0
+                If If(fis.MUHFISYEVNO, "").Trim <> "" Then yevNo = New Convert().StringToInteger(fis.MUHFISYEVNO)
                 Dim borc As Decimal = 0, alacak As Decimal = 0
                 For Each har As ModelMuhasebeGrup.MUHHAR In fis.MUHHARLIST
                     har.MUHHARREFNO = fis.MUHFISREFNO
-                    ' A line without a date belongs to the voucher's date (the ledger's periods follow it).
-                    If har.MUHHARTAR <= Convert.BosTarih Then har.MUHHARTAR = fis.MUHFISTAR
-                    ' Likewise a line without a number carries its voucher's number (the ledger's "Fiş No").
-                    If If(har.MUHHARNO, "").Trim = "" Then har.MUHHARNO = fis.MUHFISNO
+                    ' Every line takes its voucher's date, number and yevmiye number, whatever it held:
+                    ' the ledger's periods, "Fiş No" and "Yevmiye No" follow the voucher.
+                    har.MUHHARTAR = fis.MUHFISTAR
+                    har.MUHHARNO = fis.MUHFISNO
+                    har.MUHHARYEVNO = yevNo
                     If har.MUHHARBATIPI = Enums.Eta.Gcflag.Borc Then borc += har.MUHHARTUTAR
                     If har.MUHHARBATIPI = Enums.Eta.Gcflag.Alacak Then alacak += har.MUHHARTUTAR
                     Ekle("MUHHAR", har)
                 Next
-                Dim yevNo As Integer = 0
-                If If(fis.MUHFISYEVNO, "").Trim <> "" Then yevNo = New Convert().StringToInteger(fis.MUHFISYEVNO)
                 Ekle("MUHFIS", fis, "MUHFISYEVNO", yevNo, "MUHFISBORCTOP", borc, "MUHFISALACAKTOP", alacak)
                 Logla(fis.MUHFISREFNO, simdi)
                 sonuc.Add(New IResult With {.RefNo = fis.MUHFISREFNO, .EvrakNo = fis.MUHFISNO})
