@@ -188,7 +188,7 @@ Partial Class FrmListMuhFis
         'GridColumn1
         '
         Me.GridColumn1.Caption = "Açıklama 1"
-        Me.GridColumn1.FieldName = "MUHHARACIKLAMA"
+        Me.GridColumn1.FieldName = "MUHHARACIKLAMA1"
         Me.GridColumn1.Name = "GridColumn1"
         Me.GridColumn1.Visible = True
         Me.GridColumn1.VisibleIndex = 8

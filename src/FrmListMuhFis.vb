@@ -54,7 +54,7 @@ ORDER BY MUHFISTAR"
             GridControl2.DataSource = _Table
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -98,7 +98,7 @@ WHERE MUHHARREFNO= '" & _RefNo & "' ORDER BY MUHHARSIRANO"
             secmodul.DisplayMember = "NAME"
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
     Sub KullaniciGetir()
@@ -134,7 +134,7 @@ WHERE MUHHARREFNO= '" & _RefNo & "' ORDER BY MUHHARSIRANO"
                 Frm.ShowDialog()
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 

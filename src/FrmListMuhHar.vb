@@ -57,7 +57,7 @@ FROM " & SirketName & "..MUHHAR WITH(NOLOCK) ORDER BY MUHHARSIRANO"
             ObredexCommon.Obredex.Data.DataFill.View(Command, GridControl1)
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub

@@ -100,7 +100,7 @@ Partial Public Class FrmMuhasebeFis
                 TryCast(sender, ButtonEdit).Text = Frm.Result.Item(0).SatKod
             End If
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -235,8 +235,8 @@ Partial Public Class FrmMuhasebeFis
                 ' for it.
                 GridViewMuhFisKalemleri.SetFocusedRowCellValue("MUHHARMUHKOD", Frm.Result.Item(0).HesKod)
             End If
-        Catch
-
+        Catch ex As Exception
+            Msg.Hata(ex)
         End Try
     End Sub
 
@@ -318,6 +318,7 @@ Partial Public Class FrmMuhasebeFis
                                 FrmMuh.ShowDialog()
                                 ' Leaves without validation or AltTopla, so the typed text stays
                                 ' in the cell while the new-account form is open.
+                                Baglanlist.Close()
                                 Exit Sub
                             End If
                         End If
@@ -343,6 +344,7 @@ Partial Public Class FrmMuhasebeFis
                         GridViewMuhFisKalemleri.Focus()
                         GridViewMuhFisKalemleri.ShowEditor()
                     End If
+                    Baglanlist.Close()
                     Exit Select
                 Case "MUHHARBORC"
                     ' The cell already holds the new value when this event fires, so oldborc is

@@ -188,6 +188,8 @@ Partial Public Class FrmMuhasebeFis
             ' Also reached when the voucher is not found, but not after an exception.
             Bekle = False
         Catch ex As Exception
+            ' Closing the connection also closes a reader left open by the failure.
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
 

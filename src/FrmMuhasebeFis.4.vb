@@ -111,10 +111,11 @@ Partial Public Class FrmMuhasebeFis
                     ' A DBNull cell gives an empty string and counts as 0.
                     Dim Borc As Decimal = If(DataKartRow("MUHHARBORC").ToString = "", 0, CType(DataKartRow("MUHHARBORC").ToString, Decimal))
                     Dim Alacak As Decimal = If(DataKartRow("MUHHARALACAK").ToString = "", 0, CType(DataKartRow("MUHHARALACAK").ToString, Decimal))
-                    ' A nonzero debit makes the line type 1, otherwise it is type 2. The amount is
-                    ' debit plus credit. Example: debit 0 and credit 50 give type 2 with amount
-                    ' 50. Debit 100 and credit 30 give type 1 with amount 130.
-                    Dim BATip As Obredex.Enums.Eta.Gcflag = If(Borc <> 0, 1, 2)
+                    ' A debit above the credit makes the line type 1, otherwise it is type 2. The
+                    ' amount is their difference, so the voucher stays balanced. Example: debit 0
+                    ' and credit 50 give type 2 with amount 50. Debit 100 and credit 30 give type 1
+                    ' with amount 70.
+                    Dim BATip As Obredex.Enums.Eta.Gcflag = If(Borc > Alacak, 1, 2)
                     ' Blank-code rows are left out, but the sequence number still comes from the
                     ' grid position. If rows 0 and 2 are filled and row 1 is blank, the saved
                     ' lines get 1 and 3.
@@ -124,7 +125,7 @@ Partial Public Class FrmMuhasebeFis
                                  .MUHHARSIRANO = Satir + 1,
                                  .MUHHARACIKLAMA = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARACIKLAMA").ToString(),
                                  .MUHHARBATIPI = BATip,
-                                 .MUHHARTUTAR = Borc + Alacak,
+                                 .MUHHARTUTAR = Math.Abs(Borc - Alacak),
                                  .MUHHAREVRAKNO = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREVRAKNO").ToString(),
                                  .MUHHAROZELKOD = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAROZELKOD").ToString(),
                                  .MUHHARMASMER = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARMASMER").ToString(),

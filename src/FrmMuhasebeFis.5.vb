@@ -36,7 +36,7 @@ Partial Public Class FrmMuhasebeFis
         Try
             Views.Grid.ArayaSatir(GridViewMuhFisKalemleri)
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -162,6 +162,7 @@ Partial Public Class FrmMuhasebeFis
                         txtmuhfiskasakod.Text = VeriOku("KASKOD").ToString.Trim
                         txtmuhfiskasaacik.Text = VeriOku("KASADI").ToString.Trim
                         VeriOku.Close()
+                        If Baglan.State = ConnectionState.Open Then Baglan.Close()
                     Else
                         VeriOku.Close()
                         If Baglan.State = ConnectionState.Open Then Baglan.Close()
@@ -203,7 +204,7 @@ Partial Public Class FrmMuhasebeFis
             Dim Disardanal As New FrmImports(GridViewMuhFisKalemleri, Enums.Moduller.Muhasebe)
             Disardanal.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -213,7 +214,7 @@ Partial Public Class FrmMuhasebeFis
             Dim Export As New FrmExport(GridViewMuhFisKalemleri, "Muhasebe Kalem Listesi")
             Export.ShowDialog()
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
@@ -289,6 +290,7 @@ Partial Public Class FrmMuhasebeFis
                 Msg.Mesaj("Kayıt Bulunamadı ...", True)
             End If
         Catch ex As Exception
+            If Baglan.State = ConnectionState.Open Then Baglan.Close()
             Msg.Hata(ex)
         End Try
     End Sub
@@ -423,8 +425,8 @@ Partial Public Class FrmMuhasebeFis
     Private Sub GridControl1_EditorKeyDown(sender As Object, e As KeyEventArgs) Handles GridControl1.EditorKeyDown
         Try
             ' Ctrl and the numpad star copy the value of the focused column from the row directly
-            ' above into the focused row.
-            If e.KeyCode = Keys.Multiply AndAlso e.Control = True Then
+            ' above into the focused row. The first row has no row above and is left as it is.
+            If e.KeyCode = Keys.Multiply AndAlso e.Control = True AndAlso GridViewMuhFisKalemleri.FocusedRowHandle > 0 Then
                 Dim AktifSatir As Integer
                 AktifSatir = GridViewMuhFisKalemleri.FocusedRowHandle
                 GridViewMuhFisKalemleri.SetFocusedRowCellValue(GridViewMuhFisKalemleri.FocusedColumn, GridViewMuhFisKalemleri.GetRowCellValue(AktifSatir - 1, GridViewMuhFisKalemleri.FocusedColumn))

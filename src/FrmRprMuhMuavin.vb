@@ -7,6 +7,7 @@ Imports ObredexCommon.Obredex.Data
 
 Public Class FrmRprMuhMuavin
     Dim muhkod As String
+    Dim Msg As New ObredexCommon.Obredex.Editors.Messages
 
     Sub New(ByVal fmuhkod As String)
         ' Bu çağrı Windows Form Tasarımcısı için gereklidir.
@@ -73,15 +74,15 @@ CAST(0 AS NUMERIC(28,2)) AS BAKIYE FROM " & Islemler.SirketName & "..MUHHAR WHER
             End Try
 
         Catch ex As Exception
-
+            Msg.Hata(ex)
         End Try
 
     End Sub
 
     Sub getir()
+        Dim conn = New SqlConnection(Islemler.Command.Connection.ConnectionString)
         Try
 
-            Dim conn = New SqlConnection(Islemler.Command.Connection.ConnectionString)
             If conn.State = ConnectionState.Open Then conn.Close()
             conn.Open()
 
@@ -122,7 +123,10 @@ SELECT  CASE WHEN MUHHARBATIPI=1 THEN MUHHARTUTAR ELSE  0 END AS BORC,CASE WHEN 
             If conn.State = ConnectionState.Open Then conn.Close()
 
         Catch ex As Exception
-            ' Any failure leaves the header showing zero totals and no account name.
+            ' Any failure is reported and leaves the header showing zero totals and no account
+            ' name.
+            conn.Close()
+            Msg.Hata(ex)
             txtalacaktop.Text = Decimal.Zero.ToString("N2")
             txtborctop.Text = Decimal.Zero.ToString("N2")
             txtbakiye.Text = Decimal.Zero.ToString("N2")

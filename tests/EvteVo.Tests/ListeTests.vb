@@ -133,6 +133,11 @@ Public Class ListeTests
         Assert.Equal(Ref2, CInt(Kalemler.GetRowCellValue(Yeni, "MUHHARREFNO")))
         Assert.Equal(7.5D, Hucre(Kalemler, Yeni, "Borç"))
         Assert.Empty(Mesajlar)
+
+        ' Issue 19.4: a list query that fails is reported, not dropped.
+        Islemler.SirketName = "YOKSIRKET"
+        Frm.btnYenile.PerformClick()
+        Assert.Single(Mesajlar)
     End Sub
 
     <Fact>

@@ -110,6 +110,10 @@ Public Class MuhasebeFisTests
     ''' <summary>Issue 8c: the wildcard search used to check the typed text and clear the cell.</summary>
     <Fact>
     Public Sub HesapKoduTamKodlaVeYildizliAramaylaBulunur()
+        ' Issue 19.3: a pool of three, which the lookups used up by leaving their connections open.
+        ObredexCommon.Islemler.Command.Connection.Close()
+        ObredexCommon.Islemler.Command.Connection = New SqlClient.SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString & ";Max Pool Size=3;Connect Timeout=1")
+        ObredexCommon.Islemler.Command.Connection.Open()
         Dim Frm As EvteVo.FrmMuhasebeFis = Yeni(1)
         Yaz(Frm, 0, "MUHHARMUHKOD", "600")
         Assert.Equal("600", Hucre(Frm, 0, "MUHHARMUHKOD"))
@@ -118,6 +122,10 @@ Public Class MuhasebeFisTests
         Assert.Equal("120.01", Hucre(Frm, 1, "MUHHARMUHKOD"))
         Assert.Equal("120.01", Frm.UserMuhasebeAlt1.txtmuhkod.Text)
         Assert.Equal("YURT İÇİ ALICILAR", Frm.UserMuhasebeAlt1.txtmuhadi.Text)
+        For Satir As Integer = 2 To 5
+            Yaz(Frm, Satir, "MUHHARMUHKOD", "600")
+            Assert.Equal("600", Frm.UserMuhasebeAlt1.txtmuhkod.Text)
+        Next
         Assert.Empty(Mesajlar)
     End Sub
 
@@ -274,6 +282,22 @@ Public Class MuhasebeFisTests
 
         Eski(99)
         Assert.Equal("Fiş Kaydı Bulunamadı ...", Mesajlar.Last())
+
+        ' Issue 19.1: a line holding both amounts, as an imported line may, is saved as their
+        ' difference, so the saved voucher balances as the form's totals did.
+        Dim Iki As EvteVo.FrmMuhasebeFis = Yeni(1)
+        Yaz(Iki, 0, "MUHHARMUHKOD", "600")
+        Iki.GridViewMuhFisKalemleri.GetDataRow(0)("MUHHARBORC") = 100D
+        Iki.GridViewMuhFisKalemleri.GetDataRow(0)("MUHHARALACAK") = 30D
+        Yaz(Iki, 1, "MUHHARMUHKOD", "120.01")
+        Yaz(Iki, 1, "MUHHARALACAK", 70D)
+        Assert.Equal("Kaydetmek İstediğinizden Emin misiniz ...|Kayıt Başarıyla Tamamlandı ...", Kaydet(Iki))
+        Fis = Sorgu("SELECT * FROM $MUHFIS WHERE MUHFISREFNO=2").Rows(0)
+        Assert.Equal(70D, CDec(Fis("MUHFISBORCTOP")))
+        Assert.Equal(70D, CDec(Fis("MUHFISALACAKTOP")))
+        Dim Satir1 As DataRow = Sorgu("SELECT * FROM $MUHHAR WHERE MUHHARREFNO=2 AND MUHHARSIRANO=1").Rows(0)
+        Assert.Equal(1, CInt(Satir1("MUHHARBATIPI")))
+        Assert.Equal(70D, CDec(Satir1("MUHHARTUTAR")))
     End Sub
 
     <Fact>
