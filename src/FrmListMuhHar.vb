@@ -1,11 +1,8 @@
 Imports DevExpress.XtraBars
-Imports DevExpress.XtraGrid.Views.Grid.ViewInfo
 Imports DevExpress.XtraPivotGrid
 Imports ObredexCommon.Obredex.Editors
 Imports ObredexCommon.Obredex.Views
-Imports ObredexCariForms.ObredexCariForms
 Imports ObredexCommon
-Imports ObredexCommon.Obredex.Islemler
 
 Public Class FrmListMuhHar
     Public Class IResult

@@ -2,10 +2,8 @@ Imports ObredexCommon
 Imports ObredexCommon.Obredex.Editors
 Imports ObredexCommon.Obredex.Data.Eta
 Imports DevExpress.XtraEditors
-Imports ObredexCommon.Obredex.Extensions
 Imports ObredexForms
 Imports ObredexComponents
-Imports ObredexCommon.Obredex.Layout
 Imports ObredexCommon.Islemler
 Imports ObredexCommon.Obredex.Convert
 Imports ObredexCommon.Obredex.Enums

@@ -1,8 +1,6 @@
 Imports System.Data.SqlClient
 Imports ObredexCommon
 Imports ObredexBankaForms
-Imports DevExpress.XtraLayout
-Imports DevExpress.PivotGrid
 Imports DevExpress.XtraGrid.Views.Base
 Imports DevExpress.XtraBars
 

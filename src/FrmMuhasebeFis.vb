@@ -2,11 +2,8 @@ Imports System.ComponentModel
 Imports DevExpress.XtraEditors
 Imports DevExpress.XtraEditors.Controls
 Imports System.Data.SqlClient
-Imports ObredexCommon.Scripting
-Imports ObredexCommon.Obredex.Data.Grid
 Imports ObredexCommon.Obredex.Editors
 Imports ObredexCommon.Obredex.Data.Eta.Models
-Imports ObredexCommon.Obredex.Sql
 
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmMuhasebeFis
