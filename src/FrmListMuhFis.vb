@@ -153,7 +153,7 @@ WHERE MUHHARREFNO= '" & _RefNo & "' ORDER BY MUHHARSIRANO"
         End Try
     End Sub
 
-    Private Sub GridView2_FocusedRowChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles GridViewFisListesi.FocusedRowChanged
+    Private Sub GridViewFisListesi_FocusedRowChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.FocusedRowChangedEventArgs) Handles GridViewFisListesi.FocusedRowChanged
         Try
             If GridViewFisListesi.FocusedRowHandle >= 0 Then
                 ' The value is passed as text and converted implicitly to the Integer parameter of
@@ -198,7 +198,7 @@ WHERE MUHHARREFNO= '" & _RefNo & "' ORDER BY MUHHARSIRANO"
     ''' Editing from the menu reuses the double-click path. In dialog mode this returns the row
     ''' instead of opening it.
     ''' </summary>
-    Private Sub BarButtonItem3_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMuhasebeFisiDuzenle.ItemClick
+    Private Sub btnMuhasebeFisiDuzenle_ItemClick(sender As Object, e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnMuhasebeFisiDuzenle.ItemClick
         Try
             GridControl2_DoubleClick(sender, e)
         Catch ex As Exception

@@ -26,7 +26,7 @@ Partial Class FrmListMuhHar
         Me.BarSubItem1 = New DevExpress.XtraBars.BarSubItem()
         Me.btnYeniMuhasebeFis = New DevExpress.XtraBars.BarButtonItem()
         Me.btnSeciliHesabaYeniFis = New DevExpress.XtraBars.BarButtonItem()
-        Me.btnYeniMusahebeKarti = New DevExpress.XtraBars.BarButtonItem()
+        Me.btnYeniMuhasebeKarti = New DevExpress.XtraBars.BarButtonItem()
         Me.btnDuzenle = New DevExpress.XtraBars.BarButtonItem()
         Me.btnYenile = New DevExpress.XtraBars.BarButtonItem()
         Me.btnDisaVer = New DevExpress.XtraBars.BarButtonItem()
@@ -68,7 +68,7 @@ Partial Class FrmListMuhHar
         Me.BarManager1.DockControls.Add(Me.barDockControlLeft)
         Me.BarManager1.DockControls.Add(Me.barDockControlRight)
         Me.BarManager1.Form = Me
-        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnYeniMuhasebeFis, Me.btnDuzenle, Me.BarSubItem1, Me.btnSeciliHesabaYeniFis, Me.btnYeniMusahebeKarti, Me.btnYenile, Me.btnDisaVer, Me.btnKapat})
+        Me.BarManager1.Items.AddRange(New DevExpress.XtraBars.BarItem() {Me.btnYeniMuhasebeFis, Me.btnDuzenle, Me.BarSubItem1, Me.btnSeciliHesabaYeniFis, Me.btnYeniMuhasebeKarti, Me.btnYenile, Me.btnDisaVer, Me.btnKapat})
         Me.BarManager1.MainMenu = Me.Bar2
         Me.BarManager1.MaxItemId = 8
         '
@@ -92,7 +92,7 @@ Partial Class FrmListMuhHar
         Me.BarSubItem1.Id = 2
         Me.BarSubItem1.ImageOptions.Image = Global.EvteVo.My.Resources.Resources.additem_16x162
         Me.BarSubItem1.ImageOptions.LargeImage = Global.EvteVo.My.Resources.Resources.additem_32x322
-        Me.BarSubItem1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.btnYeniMuhasebeFis, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSeciliHesabaYeniFis), New DevExpress.XtraBars.LinkPersistInfo(Me.btnYeniMusahebeKarti)})
+        Me.BarSubItem1.LinksPersistInfo.AddRange(New DevExpress.XtraBars.LinkPersistInfo() {New DevExpress.XtraBars.LinkPersistInfo(DevExpress.XtraBars.BarLinkUserDefines.PaintStyle, Me.btnYeniMuhasebeFis, DevExpress.XtraBars.BarItemPaintStyle.CaptionGlyph), New DevExpress.XtraBars.LinkPersistInfo(Me.btnSeciliHesabaYeniFis), New DevExpress.XtraBars.LinkPersistInfo(Me.btnYeniMuhasebeKarti)})
         Me.BarSubItem1.Name = "BarSubItem1"
         '
         'btnYeniMuhasebeFis
@@ -110,12 +110,12 @@ Partial Class FrmListMuhHar
         Me.btnSeciliHesabaYeniFis.ImageOptions.LargeImage = Global.EvteVo.My.Resources.Resources.additem_32x323
         Me.btnSeciliHesabaYeniFis.Name = "btnSeciliHesabaYeniFis"
         '
-        'btnYeniMusahebeKarti
+        'btnYeniMuhasebeKarti
         '
-        Me.btnYeniMusahebeKarti.Caption = "Yeni Muhasebe Kartı"
-        Me.btnYeniMusahebeKarti.Id = 4
-        Me.btnYeniMusahebeKarti.ImageOptions.Image = Global.EvteVo.My.Resources.Resources.additem_16x16
-        Me.btnYeniMusahebeKarti.Name = "btnYeniMusahebeKarti"
+        Me.btnYeniMuhasebeKarti.Caption = "Yeni Muhasebe Kartı"
+        Me.btnYeniMuhasebeKarti.Id = 4
+        Me.btnYeniMuhasebeKarti.ImageOptions.Image = Global.EvteVo.My.Resources.Resources.additem_16x16
+        Me.btnYeniMuhasebeKarti.Name = "btnYeniMuhasebeKarti"
         '
         'btnDuzenle
         '
@@ -397,7 +397,7 @@ Partial Class FrmListMuhHar
     Friend WithEvents btnDuzenle As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents BarSubItem1 As DevExpress.XtraBars.BarSubItem
     Friend WithEvents btnSeciliHesabaYeniFis As DevExpress.XtraBars.BarButtonItem
-    Friend WithEvents btnYeniMusahebeKarti As DevExpress.XtraBars.BarButtonItem
+    Friend WithEvents btnYeniMuhasebeKarti As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnYenile As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnDisaVer As DevExpress.XtraBars.BarButtonItem
     Friend WithEvents btnKapat As DevExpress.XtraBars.BarButtonItem

@@ -77,7 +77,7 @@ FROM " & SirketName & "..MUHHAR WITH(NOLOCK) ORDER BY MUHHARSIRANO"
         End Try
     End Sub
 
-    Private Sub btnYeniMusahebeKarti_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnYeniMusahebeKarti.ItemClick
+    Private Sub btnYeniMuhasebeKarti_ItemClick(sender As Object, e As ItemClickEventArgs) Handles btnYeniMuhasebeKarti.ItemClick
         Try
             Dim FrmMuhKart As New FrmMuhasebeKarti
             FrmMuhKart.YeniMuhasebeHesap()

@@ -85,7 +85,7 @@ Partial Public Class FrmMuhasebeFis
 
     End Sub
 
-    Private Sub BarButtonItem5_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFisListesi.ItemClick
+    Private Sub btnFisListesi_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnFisListesi.ItemClick
         Try
             Dim Fis As New FrmListMuhFis(True)
             If Fis.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -229,7 +229,7 @@ Partial Public Class FrmMuhasebeFis
     End Sub
 
 
-    Private Sub BarButtonItem9_ItemClick_1(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem9.ItemClick
+    Private Sub BarButtonItem9_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles BarButtonItem9.ItemClick
         Try
             ' The first visible column is used so that hidden columns are skipped.
             GridViewMuhFisKalemleri.FocusedColumn = GridViewMuhFisKalemleri.VisibleColumns(0)

@@ -388,7 +388,7 @@ Partial Public Class FrmMuhasebeFis
         End Try
     End Sub
 
-    Private Sub GridView1_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewMuhFisKalemleri.CellValueChanged
+    Private Sub GridViewMuhFisKalemleri_CellValueChanged(sender As Object, e As DevExpress.XtraGrid.Views.Base.CellValueChangedEventArgs) Handles GridViewMuhFisKalemleri.CellValueChanged
         Try
             ' YanBekle is raised around the code's own writes to the account cell; skipping here
             ' keeps those writes from starting another lookup or dialog.

@@ -245,7 +245,7 @@ Partial Public Class FrmMuhasebeFis
     ''' Handles below 0 mean no data row is focused, for example after FocusedRowHandle = -1 in the
     ''' save handler. The detail panel is then cleared with an empty code.
     ''' </summary>
-    Private Sub GridView1_FocusedRowObjectChanged(sender As Object, e As FocusedRowObjectChangedEventArgs) Handles GridViewMuhFisKalemleri.FocusedRowObjectChanged
+    Private Sub GridViewMuhFisKalemleri_FocusedRowObjectChanged(sender As Object, e As FocusedRowObjectChangedEventArgs) Handles GridViewMuhFisKalemleri.FocusedRowObjectChanged
         Try
             Dim strCari As String = ""
             If GridViewMuhFisKalemleri.FocusedRowHandle >= 0 Then

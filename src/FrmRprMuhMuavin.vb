@@ -29,7 +29,7 @@ Public Class FrmRprMuhMuavin
 
     End Sub
 
-    Private Sub frm_muavin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmRprMuhMuavin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
         Try
             If chkalthesap.Checked = True Then
@@ -156,7 +156,7 @@ SELECT  CASE WHEN MUHHARBATIPI=1 THEN MUHHARTUTAR ELSE  0 END AS BORC,CASE WHEN 
     Private Sub chkalthesap_CheckedChanged(sender As Object, e As EventArgs) Handles chkalthesap.CheckedChanged
         Try
             ' Reruns the whole load so the grid and pivot match the new setting.
-            frm_muavin_Load(sender, e)
+            FrmRprMuhMuavin_Load(sender, e)
         Catch ex As Exception
 
         End Try
