@@ -277,13 +277,13 @@ Partial Public Class FrmMuhasebeFis
             ' When no row is found, for example pressing next on the newest voucher, the current
             ' voucher stays loaded and a message is shown.
             If VeriOku.Read Then
-                Dim SiraNo As Integer
-                SiraNo = CType(VeriOku("MUHFISREFNO").ToString, Integer)
+                Dim RefNo As Integer
+                RefNo = CType(VeriOku("MUHFISREFNO").ToString, Integer)
                 VeriOku.Close()
                 ' The reader and the connection are both closed before Eski is called with the
                 ' found number.
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()
-                Eski(SiraNo)
+                Eski(RefNo)
             Else
                 VeriOku.Close()
                 If Baglan.State = ConnectionState.Open Then Baglan.Close()

@@ -161,7 +161,7 @@ Partial Public Class FrmMuhasebeFis
     Public Sub Degistir(sender As Object)
         Try
             Dim mesaj As String = ""
-            Dim gndr As String = ""
+            Dim Deger As String = ""
             Dim Kolon As String = ""
 
             Select Case sender.name
@@ -170,7 +170,7 @@ Partial Public Class FrmMuhasebeFis
                         Msg.Mesaj("Lütfen Döviz Kodu Girişi Sağlayınız ...", True)
                         Exit Sub
                     Else
-                        gndr = txtmuhfisdovkod.Text.Trim
+                        Deger = txtmuhfisdovkod.Text.Trim
                         Kolon = "MUHHARDOVKOD"
                         mesaj = "Döviz Kodlarını"
                     End If
@@ -179,7 +179,7 @@ Partial Public Class FrmMuhasebeFis
                         Msg.Mesaj("Lütfen Döviz Türü Girişi Sağlayınız ...", True)
                         Exit Sub
                     Else
-                        gndr = txtmuhfisdovtur.Text.Trim
+                        Deger = txtmuhfisdovtur.Text.Trim
                         Kolon = "MUHHARDOVTUR"
                         mesaj = "Döviz Türlerini"
                     End If
@@ -190,7 +190,7 @@ Partial Public Class FrmMuhasebeFis
                     Else
                         ' The rate is taken from EditValue rather than the trimmed text, so the
                         ' value goes to the column as the editor holds it.
-                        gndr = txtmuhfisdovkur.EditValue
+                        Deger = txtmuhfisdovkur.EditValue
                         Kolon = "MUHHARDOVKUR"
                         mesaj = "Döviz Kurlarını"
                     End If
@@ -199,9 +199,9 @@ Partial Public Class FrmMuhasebeFis
                 ' Only rows that have an account code receive the value. Rows with a blank account
                 ' are left as they are.
                 For i As Integer = 0 To GridViewMuhFisKalemleri.DataRowCount - 1
-                    Dim deger2 As String = (GridViewMuhFisKalemleri.GetRowCellValue(i, "MUHHARMUHKOD")).ToString.Trim
-                    If deger2 <> "" Then
-                        GridViewMuhFisKalemleri.SetRowCellValue(i, Kolon, gndr)
+                    Dim MuhKod As String = (GridViewMuhFisKalemleri.GetRowCellValue(i, "MUHHARMUHKOD")).ToString.Trim
+                    If MuhKod <> "" Then
+                        GridViewMuhFisKalemleri.SetRowCellValue(i, Kolon, Deger)
                     End If
                 Next
             End If
@@ -292,7 +292,7 @@ Partial Public Class FrmMuhasebeFis
                     Cmd.Connection = Baglanlist
 
                     Dim Muhasebe As New Obredex.Data.Eta.Controls(Cmd)
-                    Dim EskiMuhKod As String = ""
+                    Dim MuhKod As String = ""
                     ' Counts accounts whose code followed by name contains the typed text. A '*'
                     ' typed by the user becomes the SQL '%' wildcard, so "120*KASA" searches
                     ' '%120%KASA%'.
@@ -303,7 +303,7 @@ Partial Public Class FrmMuhasebeFis
                     ' the prompts below.
                     If DrMuh = 1 Then
                         Cmd.CommandText = "SELECT top 1 MUHKOD FROM " & SirketName & "..MUHHESAP WITH(NOLOCK) WHERE MUHKOD +'' + MUHADI1  LIKE '%' + @ARA + '%'"
-                        EskiMuhKod = Cmd.ExecuteScalar
+                        MuhKod = Cmd.ExecuteScalar
                     Else
                         ' Creating an account is offered only when nothing matched and no wildcard
                         ' was typed. A wildcard search with no match, or a declined offer, goes
@@ -323,18 +323,18 @@ Partial Public Class FrmMuhasebeFis
                         Dim Frm As New FrmListMuhasebe(True)
                         Frm.txtkod.Text = deger
                         If Frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                            EskiMuhKod = Frm.Result.Item(0).HesKod
+                            MuhKod = Frm.Result.Item(0).HesKod
                         End If
                     End If
                     Cmd.Parameters.Clear()
 
-                    If EskiMuhKod <> "" Then
-                        Getir(EskiMuhKod)
+                    If MuhKod <> "" Then
+                        Getir(MuhKod)
                     End If
                     ' If the code found fails the Controls check, the cell is cleared without
                     ' re-triggering the lookup. The editor then reopens on the first visible
                     ' column.
-                    If Muhasebe.Muhasebe(EskiMuhKod) = False Then
+                    If Muhasebe.Muhasebe(MuhKod) = False Then
                         YanBekle = True
                         GridViewMuhFisKalemleri.SetRowCellValue(e.RowHandle, "MUHHARMUHKOD", Nothing)
                         YanBekle = False
@@ -345,35 +345,35 @@ Partial Public Class FrmMuhasebeFis
                     Baglanlist.Close()
                     Exit Select
                 Case "MUHHARBORC"
-                    ' The cell already holds the new value when this event fires, so oldborc is
-                    ' the amount just entered. A blank cell counts as 0.
-                    Dim oldborc As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString)
-                    Dim oldalcak As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString)
+                    ' The cell already holds the new value when this event fires, so Borc is the
+                    ' amount just entered. A blank cell counts as 0.
+                    Dim Borc As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString)
+                    Dim Alacak As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString)
                     If deger = "" Then
                         deger = 0
                     End If
                     ' A line keeps either a debit or a credit. A nonzero debit zeroes the credit.
                     ' That write re-enters YanTopla with value 0, which changes nothing more, so
                     ' the two cases do not loop.
-                    If Not CDbl(deger) = 0 And Not oldalcak = 0 Then
+                    If Not CDbl(deger) = 0 And Not Alacak = 0 Then
                         GridViewMuhFisKalemleri.SetRowCellValue(e.RowHandle, "MUHHARALACAK", 0)
                     End If
                     ' Negative amounts are not kept. A debit of -5 is reset to 0.
-                    If oldborc < 0 Then
+                    If Borc < 0 Then
                         GridViewMuhFisKalemleri.SetRowCellValue(e.RowHandle, "MUHHARBORC", 0)
                     End If
                     Exit Select
                 Case "MUHHARALACAK"
-                    Dim oldalcak As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString)
-                    Dim oldborc As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString)
+                    Dim Alacak As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString)
+                    Dim Borc As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString)
                     If deger = "" Then
                         deger = 0
                     End If
                     ' Mirror of the debit case: a nonzero credit zeroes the debit on the same row.
-                    If Not CDbl(deger) = 0 And Not oldborc = 0 Then
+                    If Not CDbl(deger) = 0 And Not Borc = 0 Then
                         GridViewMuhFisKalemleri.SetRowCellValue(e.RowHandle, "MUHHARBORC", 0)
                     End If
-                    If oldalcak < 0 Then
+                    If Alacak < 0 Then
                         GridViewMuhFisKalemleri.SetRowCellValue(e.RowHandle, "MUHHARALACAK", 0)
                     End If
                     Exit Select

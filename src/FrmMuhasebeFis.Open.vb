@@ -71,9 +71,9 @@ Partial Public Class FrmMuhasebeFis
             Baglan.Open()
             Dim Cmd As New SqlClient.SqlCommand With {.Connection = Baglan}
 
-            Dim MuhasebeFis_ess As New Obredex.Data.Eta.Manage.ManageMuhasebe(Cmd, Islemler.MasterName, Islemler.KulKod)
+            Dim Muhasebe As New Obredex.Data.Eta.Manage.ManageMuhasebe(Cmd, Islemler.MasterName, Islemler.KulKod)
 
-            txtmuhfisbeltur.Text = MuhasebeFis_ess.BelgeTur(0, TipGenel.MUHGENFTNO, Moduller.Muhasebe)
+            txtmuhfisbeltur.Text = Muhasebe.BelgeTur(0, TipGenel.MUHGENFTNO, Moduller.Muhasebe)
 
             If Baglan.State = ConnectionState.Open Then Baglan.Close()
 

@@ -69,10 +69,10 @@ Partial Public Class FrmMuhasebeFis
             ' first failure that row is focused and saving stops.
             For Satir As Integer = 0 To GridViewMuhFisKalemleri.DataRowCount - 1
                 Dim DataKartRow As DataRow = GridViewMuhFisKalemleri.GetDataRow(Satir)
-                Dim SiparisKodu As String = DataKartRow("MUHHARMUHKOD").ToString
-                If SiparisKodu <> "" Then
+                Dim MuhKod As String = DataKartRow("MUHHARMUHKOD").ToString
+                If MuhKod <> "" Then
                     intSayi += 1
-                    If Control.Muhasebe(SiparisKodu) = False Then
+                    If Control.Muhasebe(MuhKod) = False Then
                         GridViewMuhFisKalemleri.FocusedRowHandle = Satir
                         Exit Sub
                     End If
@@ -102,10 +102,10 @@ Partial Public Class FrmMuhasebeFis
                 Dim Muhasebe As New Obredex.Data.Eta.Manage.ManageMuhasebe(Komut, Islemler.MasterName, Islemler.KulKod)
                 Dim _FIS As New List(Of Obredex.Data.Eta.Models.ModelMuhasebeGrup.MUHFIS)
                 Dim _HAR As New List(Of Obredex.Data.Eta.Models.ModelMuhasebeGrup.MUHHAR)
-                Dim _ConvertStrDate As New ObredexCommon.Obredex.Convert
+                Dim _Convert As New ObredexCommon.Obredex.Convert
                 For Satir As Integer = 0 To GridViewMuhFisKalemleri.DataRowCount - 1
                     Dim DataKartRow As DataRow = GridViewMuhFisKalemleri.GetDataRow(Satir)
-                    Dim sSipKodu As String = DataKartRow("MUHHARMUHKOD").ToString
+                    Dim MuhKod As String = DataKartRow("MUHHARMUHKOD").ToString
                     ' A DBNull cell gives an empty string and counts as 0.
                     Dim Borc As Decimal = If(DataKartRow("MUHHARBORC").ToString = "", 0, CType(DataKartRow("MUHHARBORC").ToString, Decimal))
                     Dim Alacak As Decimal = If(DataKartRow("MUHHARALACAK").ToString = "", 0, CType(DataKartRow("MUHHARALACAK").ToString, Decimal))
@@ -117,9 +117,9 @@ Partial Public Class FrmMuhasebeFis
                     ' Blank-code rows are left out, but the sequence number still comes from the
                     ' grid position. If rows 0 and 2 are filled and row 1 is blank, the saved
                     ' lines get 1 and 3.
-                    If sSipKodu <> "" Then
+                    If MuhKod <> "" Then
                         _HAR.Add(New Obredex.Data.Eta.Models.ModelMuhasebeGrup.MUHHAR With {
-                                 .MUHHARMUHKOD = sSipKodu,
+                                 .MUHHARMUHKOD = MuhKod,
                                  .MUHHARSIRANO = Satir + 1,
                                  .MUHHARACIKLAMA = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARACIKLAMA").ToString(),
                                  .MUHHARBATIPI = BATip,
@@ -130,37 +130,37 @@ Partial Public Class FrmMuhasebeFis
                                  .MUHHARACIKLAMA1 = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARACIKLAMA1").ToString(),
                                  .MUHHARACIKLAMA2 = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARACIKLAMA2").ToString(),
                                  .MUHHARACIKLAMA3 = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARACIKLAMA3").ToString(),
-                                 .MUHHAREVRAKTAR = _ConvertStrDate.StringToDate(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREVRAKTAR").ToString()),
-                                 .MUHHARVADESİ = _ConvertStrDate.StringToDate(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARVADESİ").ToString()),
+                                 .MUHHAREVRAKTAR = _Convert.StringToDate(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREVRAKTAR").ToString()),
+                                 .MUHHARVADESİ = _Convert.StringToDate(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARVADESİ").ToString()),
                                  .MUHHARBELTUR = txtmuhfisbeltur.Text,
                                  .MUHHARCINSI = TipGenel.MUHGENFTNO,
                                  .MUHHARDOVKOD = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARDOVKOD").ToString().Trim,
-                                 .MUHHARDOVKUR = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARDOVKUR").ToString().Trim),
+                                 .MUHHARDOVKUR = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARDOVKUR").ToString().Trim),
                                  .MUHHARDOVTUR = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARDOVTUR").ToString().Trim,
-                                 .MUHHARDOVTUTAR = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARDOVTUTAR").ToString().Trim),
+                                 .MUHHARDOVTUTAR = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARDOVTUTAR").ToString().Trim),
                                  .MUHHAREKCHAR1 = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKCHAR1").ToString().Trim,
                                  .MUHHAREKCHAR2 = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKCHAR2").ToString().Trim,
-                                 .MUHHAREKDATE1 = _ConvertStrDate.StringToDate(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKDATE1").ToString()),
-                                 .MUHHAREKDATE2 = _ConvertStrDate.StringToDate(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKDATE2").ToString()),
-                                 .MUHHAREKDOVTUT1 = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKDOVTUT1").ToString().Trim),
-                                 .MUHHAREKDOVTUT2 = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKDOVTUT2").ToString().Trim),
-                                 .MUHHAREKINT1 = _ConvertStrDate.StringToInteger(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKINT1").ToString().Trim),
-                                 .MUHHAREKINT2 = _ConvertStrDate.StringToInteger(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKINT2").ToString().Trim),
-                                 .MUHHAREKMIK1 = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKMIK1").ToString().Trim),
-                                 .MUHHAREKMIK2 = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKMIK2").ToString().Trim),
-                                 .MUHHAREKORAN1 = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKORAN1").ToString().Trim),
-                                 .MUHHAREKORAN2 = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKORAN2").ToString().Trim),
-                                 .MUHHAREKTUT1 = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKTUT1").ToString().Trim),
-                                 .MUHHAREKTUT2 = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKTUT2").ToString().Trim),
+                                 .MUHHAREKDATE1 = _Convert.StringToDate(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKDATE1").ToString()),
+                                 .MUHHAREKDATE2 = _Convert.StringToDate(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKDATE2").ToString()),
+                                 .MUHHAREKDOVTUT1 = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKDOVTUT1").ToString().Trim),
+                                 .MUHHAREKDOVTUT2 = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKDOVTUT2").ToString().Trim),
+                                 .MUHHAREKINT1 = _Convert.StringToInteger(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKINT1").ToString().Trim),
+                                 .MUHHAREKINT2 = _Convert.StringToInteger(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKINT2").ToString().Trim),
+                                 .MUHHAREKMIK1 = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKMIK1").ToString().Trim),
+                                 .MUHHAREKMIK2 = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKMIK2").ToString().Trim),
+                                 .MUHHAREKORAN1 = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKORAN1").ToString().Trim),
+                                 .MUHHAREKORAN2 = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKORAN2").ToString().Trim),
+                                 .MUHHAREKTUT1 = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKTUT1").ToString().Trim),
+                                 .MUHHAREKTUT2 = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAREKTUT2").ToString().Trim),
                                  .MUHHARKAYNAK = 0,
-                                 .MUHHARMATATEFLAG = _ConvertStrDate.StringToInteger(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARMATATEFLAG").ToString().Trim),
-                                 .MUHHARMIKTUT = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARMIKTUT").ToString().Trim),
+                                 .MUHHARMATATEFLAG = _Convert.StringToInteger(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARMATATEFLAG").ToString().Trim),
+                                 .MUHHARMIKTUT = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARMIKTUT").ToString().Trim),
                                  .MUHHARNO = GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARNO").ToString().Trim,
-                                 .MUHHAROZELFLAG = _ConvertStrDate.StringToInteger(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAROZELFLAG").ToString().Trim),
-                                 .MUHHARTAR = _ConvertStrDate.StringToDate(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARTAR").ToString()),
-                                 .MUHHARVADEORAN = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARVADEORAN").ToString().Trim),
-                                 .MUHHARVADETUTAR = _ConvertStrDate.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARVADETUTAR").ToString().Trim),
-                                 .MUHHARYEVNO = _ConvertStrDate.StringToInteger(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARYEVNO").ToString().Trim),
+                                 .MUHHAROZELFLAG = _Convert.StringToInteger(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHAROZELFLAG").ToString().Trim),
+                                 .MUHHARTAR = _Convert.StringToDate(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARTAR").ToString()),
+                                 .MUHHARVADEORAN = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARVADEORAN").ToString().Trim),
+                                 .MUHHARVADETUTAR = _Convert.StringToDecimal(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARVADETUTAR").ToString().Trim),
+                                 .MUHHARYEVNO = _Convert.StringToInteger(GridViewMuhFisKalemleri.GetRowCellValue(Satir, "MUHHARYEVNO").ToString().Trim),
                                  .MUHHARREFNO = intRefNo,
                                  .MUHHARKAYITONC = TipGenel.MUHGENFTKAYONC,
                                  .MUHHARTFRSFLAG = 0
@@ -173,23 +173,23 @@ Partial Public Class FrmMuhasebeFis
                 ' A single header is built, and it carries all collected lines in MUHHARLIST.
                 _FIS.Add(New Obredex.Data.Eta.Models.ModelMuhasebeGrup.MUHFIS With {
                                 .MUHFISREFNO = intRefNo,
-                                .MUHFISTAR = _ConvertStrDate.StringToDate(CType(txtmuhfistar.EditValue, String)),
+                                .MUHFISTAR = _Convert.StringToDate(CType(txtmuhfistar.EditValue, String)),
                                 .MUHFISNO = txtmuhfisno.Text.Trim,
                                 .MUHFISYEVNO = txtmuhfisyevno.Text.Trim,
                                 .MUHFISBELTUR = txtmuhfisbeltur.Text.Trim,
                                 .MUHFISOZELKOD1 = txtmuhfisozkod1.Text.Trim,
                                 .MUHFISOZELKOD2 = txtmuhfisozkod2.Text.Trim,
                                 .MUHFISOZELKOD3 = txtmuhfisozkod3.Text.Trim,
-                                .MUHFISDOVTAR = _ConvertStrDate.StringToDate(txtmuhfisdovtar.Text.Trim),
+                                .MUHFISDOVTAR = _Convert.StringToDate(txtmuhfisdovtar.Text.Trim),
                                 .MUHFISDOVKOD = txtmuhfisdovkod.Text.Trim,
                                 .MUHFISDOVKUR = CType(txtmuhfisdovkur.Text.Trim, Decimal),
                                 .MUHFISDOVTUR = txtmuhfisdovtur.Text.Trim,
                                 .MUHFISHAZKOD = txtmuhfishazkod.Text.Trim,
                                 .MUHFISKONTKOD = txtmuhfiskontkod.Text.Trim,
                                 .MUHFISONAYKOD = txtmuhfisonaykod.Text.Trim,
-                                .MUHFISHAZTAR = _ConvertStrDate.StringToDate(CType(txtmuhfishaztar.EditValue, String)),
-                                .MUHFISKONTTAR = _ConvertStrDate.StringToDate(CType(txtmuhfiskonttar.EditValue, String)),
-                                .MUHFISONAYTAR = _ConvertStrDate.StringToDate(CType(txtmuhfisonaytar.EditValue, String)),
+                                .MUHFISHAZTAR = _Convert.StringToDate(CType(txtmuhfishaztar.EditValue, String)),
+                                .MUHFISKONTTAR = _Convert.StringToDate(CType(txtmuhfiskonttar.EditValue, String)),
+                                .MUHFISONAYTAR = _Convert.StringToDate(CType(txtmuhfisonaytar.EditValue, String)),
                                 .MUHFISHAZNOT = txtmuhfishaznot.Text.Trim,
                                 .MUHFISKONTNOT = txtmuhfiskontnot.Text.Trim,
                                 .MUHFISONAYNOT = txtmuhfisonaynot.Text.Trim,
@@ -247,13 +247,13 @@ Partial Public Class FrmMuhasebeFis
     ''' </summary>
     Private Sub GridViewMuhFisKalemleri_FocusedRowObjectChanged(sender As Object, e As FocusedRowObjectChangedEventArgs) Handles GridViewMuhFisKalemleri.FocusedRowObjectChanged
         Try
-            Dim strCari As String = ""
+            Dim MuhKod As String = ""
             If GridViewMuhFisKalemleri.FocusedRowHandle >= 0 Then
-                strCari = GridViewMuhFisKalemleri.GetFocusedRowCellValue("MUHHARMUHKOD").ToString.Trim
+                MuhKod = GridViewMuhFisKalemleri.GetFocusedRowCellValue("MUHHARMUHKOD").ToString.Trim
             Else
-                strCari = ""
+                MuhKod = ""
             End If
-            UserMuhasebeAlt1.Getir(strCari)
+            UserMuhasebeAlt1.Getir(MuhKod)
         Catch ex As Exception
             Msg.Hata(ex)
         End Try
@@ -356,12 +356,10 @@ Partial Public Class FrmMuhasebeFis
     Sub BaslikGetir()
         Try
             Dim _Titles As New ObredexCommon.Obredex.Data.Eta.Titles(Islemler.Command, Obredex.Enums.Moduller.MuhasebeModul)
-            ' This local Msg shadows the shared Msg only inside the Try block. The Catch below
-            ' still reaches the shared one.
-            Dim Msg = _Titles.Islem(ObredexCommon.Obredex.Data.Eta.Titles.Type.All)
-            lblozkod1.Text = Msg.Saha1
-            lblozkod2.Text = Msg.Saha2
-            lblozkod3.Text = Msg.Saha3
+            Dim Basliklar = _Titles.Islem(ObredexCommon.Obredex.Data.Eta.Titles.Type.All)
+            lblozkod1.Text = Basliklar.Saha1
+            lblozkod2.Text = Basliklar.Saha2
+            lblozkod3.Text = Basliklar.Saha3
 
 
         Catch ex As Exception
