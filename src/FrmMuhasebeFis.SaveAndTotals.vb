@@ -42,9 +42,9 @@ Partial Public Class FrmMuhasebeFis
             ' handles that.
             Dim decBorc As Decimal = txtborctop.Text.Trim
             Dim decAlacak As Decimal = txtalacaktop.Text.Trim
-            ' Only type 1 vouchers must balance. Other types skip the balance check and need a
+            ' Only Mahsup vouchers must balance. Other types skip the balance check and need a
             ' cash code instead.
-            If TipGenel.MUHGENFTTIP = 1 Then
+            If TipGenel.MUHGENFTTIP = MuhCins.Mahsup Then
                 If decAlacak <> decBorc Then
                     Msg.Mesaj("Borç ve Alacak Toplamı Eşit Olmalı ...", True)
                     Exit Sub
@@ -109,11 +109,11 @@ Partial Public Class FrmMuhasebeFis
                     ' A DBNull cell gives an empty string and counts as 0.
                     Dim Borc As Decimal = If(DataKartRow("MUHHARBORC").ToString = "", 0, CType(DataKartRow("MUHHARBORC").ToString, Decimal))
                     Dim Alacak As Decimal = If(DataKartRow("MUHHARALACAK").ToString = "", 0, CType(DataKartRow("MUHHARALACAK").ToString, Decimal))
-                    ' A debit above the credit makes the line type 1, otherwise it is type 2. The
+                    ' A debit above the credit makes a debit line, otherwise it is a credit line. The
                     ' amount is their difference, so the voucher stays balanced. Example: debit 0
-                    ' and credit 50 give type 2 with amount 50. Debit 100 and credit 30 give type 1
-                    ' with amount 70.
-                    Dim BATip As Obredex.Enums.Eta.Gcflag = If(Borc > Alacak, 1, 2)
+                    ' and credit 50 give a credit line with amount 50. Debit 100 and credit 30 give a
+                    ' debit line with amount 70.
+                    Dim BATip As Obredex.Enums.Eta.Gcflag = If(Borc > Alacak, Obredex.Enums.Eta.Gcflag.Borc, Obredex.Enums.Eta.Gcflag.Alacak)
                     ' Blank-code rows are left out, but the sequence number still comes from the
                     ' grid position. If rows 0 and 2 are filled and row 1 is blank, the saved
                     ' lines get 1 and 3.
@@ -312,9 +312,9 @@ Partial Public Class FrmMuhasebeFis
             txtborctop.EditValue = decBorcTop
             txtalacaktop.EditValue = decAlacakTop
 
-            ' For type 1 the shortfall goes in the opposite column and is coloured red. Debit 500
+            ' For Mahsup the shortfall goes in the opposite column and is coloured red. Debit 500
             ' and credit 300 put 200 into txtalacakfark.
-            If TipGenel.MUHGENFTTIP = "1" Then
+            If TipGenel.MUHGENFTTIP = MuhCins.Mahsup Then
 
                 If decBorcTop = decAlacakTop Then
                     txtborcfark.EditValue = 0
