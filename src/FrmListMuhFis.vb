@@ -48,10 +48,7 @@ Public Class FrmListMuhFis
 LEFT JOIN " & Islemler.SirketName & "..SIRKETLOG T2 WITH(NOLOCK) ON(SIRLOGKYTTIPI='" & Enums.KayitTip.Fis & "' AND SIRLOGKONU='" & Enums.Modul.Muhasebe & "' AND MUHFIS.MUHFISREFNO=T2.SIRLOGKYTREFNO AND T2.SIRLOGMODUL='" & Enums.Moduller.Muhasebe & "')
 ORDER BY MUHFISTAR"
 
-            Dim _Table As New DataTable
-            _Table = DataFill.Datatable(Islemler.Command)
-
-            GridControl2.DataSource = _Table
+            GridControl2.DataSource = DataFill.Datatable(Islemler.Command)
 
         Catch ex As Exception
             Msg.Hata(ex)

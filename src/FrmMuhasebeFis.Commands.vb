@@ -141,8 +141,7 @@ Partial Public Class FrmMuhasebeFis
                 ' wildcard. For example, "10*mer" becomes "10%MER" and is then wrapped in % on
                 ' both sides.
                 Komut.Parameters.AddWithValue("kaskod", Replace(txtmuhfiskasakod.Text.Trim.ToUpper, "*", "%"))
-                Dim Sayi As Integer
-                Sayi = Komut.ExecuteScalar
+                Dim Sayi As Integer = Komut.ExecuteScalar
                 ' Zero matches also open the picker, so a code that finds nothing still lets the
                 ' user choose from the full list.
                 If Sayi > 1 Or Sayi = 0 Then
@@ -150,8 +149,8 @@ Partial Public Class FrmMuhasebeFis
                     Dim Kasa As New FrmListKasaKart(True)
                     If Kasa.ShowDialog = Windows.Forms.DialogResult.OK Then
                         ' Values returned by the picker are trimmed before they are shown here.
-                        txtmuhfiskasakod.Text = Kasa.Result(0).KasKod.ToString.Trim
-                        txtmuhfiskasaacik.Text = Kasa.Result(0).KasAdi.ToString.Trim
+                        txtmuhfiskasakod.Text = Kasa.Result(0).KasKod.Trim
+                        txtmuhfiskasaacik.Text = Kasa.Result(0).KasAdi.Trim
                     End If
                 Else
                     ' The same @kaskod parameter is reused because the parameters are not cleared
@@ -277,8 +276,7 @@ Partial Public Class FrmMuhasebeFis
             ' When no row is found, for example pressing next on the newest voucher, the current
             ' voucher stays loaded and a message is shown.
             If VeriOku.Read Then
-                Dim RefNo As Integer
-                RefNo = CType(VeriOku("MUHFISREFNO").ToString, Integer)
+                Dim RefNo As Integer = CType(VeriOku("MUHFISREFNO").ToString, Integer)
                 VeriOku.Close()
                 ' The reader and the connection are both closed before Eski is called with the
                 ' found number.
@@ -315,7 +313,7 @@ Partial Public Class FrmMuhasebeFis
 
     Private Sub btnyazdir_ItemClick(ByVal sender As System.Object, ByVal e As DevExpress.XtraBars.ItemClickEventArgs) Handles btnyazdir.ItemClick
         Try
-            If txtmuhfisrefno.Text.ToString.Trim = "" Or txtmuhfisrefno.Text.ToString.Trim = "0" Then Exit Sub
+            If txtmuhfisrefno.Text.Trim = "" Or txtmuhfisrefno.Text.Trim = "0" Then Exit Sub
             Dim Frm As New FrmListDizaynTip(Enums.Design.Moduller.Muhasebe, txtmuhfisrefno.Text.Trim(), "", "")
             Frm.ShowDialog()
         Catch ex As Exception
@@ -327,7 +325,7 @@ Partial Public Class FrmMuhasebeFis
         Try
             ' Record info is only shown for a saved voucher number, and the check prevents CInt
             ' from running on empty text.
-            If txtmuhfisrefno.Text.ToString.Trim = "" Or txtmuhfisrefno.Text.ToString.Trim = "0" Then Exit Sub
+            If txtmuhfisrefno.Text.Trim = "" Or txtmuhfisrefno.Text.Trim = "0" Then Exit Sub
             Dim KayBil As New FrmKayitBilgi(Enums.Moduller.Muhasebe, CInt(txtmuhfisrefno.Text.Trim), "")
             KayBil.ShowDialog()
         Catch ex As Exception
@@ -372,8 +370,6 @@ Partial Public Class FrmMuhasebeFis
     Private Sub txtmuhfiskasakod_TextChanged(sender As Object, e As EventArgs) Handles txtmuhfisaciklama.TextChanged, txtmuhfisdovkur.TextChanged, txtmuhfisdovkod.TextChanged, txtmuhfisdovtur.TextChanged, txtmuhfisdovtutar.TextChanged, txtmuhfisdovtar.TextChanged, txtmuhfiskasaacik.TextChanged, txtmuhfishazkod.TextChanged, txtmuhfishaztar.TextChanged, txtmuhfishaznot.TextChanged, txtmuhfiskontkod.TextChanged, txtmuhfiskonttar.TextChanged, txtmuhfiskontnot.TextChanged, txtmuhfiskasakod.TextChanged, txtmuhfisodeme.TextChanged, txtmuhfisno.TextChanged, txtmuhfisonaykod.TextChanged, txtmuhfisonaytar.TextChanged, txtmuhfisonaynot.TextChanged,
         txtmuhfisyevno.TextChanged, txtmuhfistar.TextChanged, txtmuhfisbeltur.TextChanged, txtmuhfisozkod1.TextChanged, txtmuhfisozkod2.TextChanged, txtmuhfisozkod3.TextChanged, txtmuhfisisyeri.TextChanged, txtmuhfismasmer.TextChanged
         Try
-            If sender.name.ToString = "" Then
-            End If
             Bekle = True
         Catch ex As Exception
             Msg.Hata(ex)
@@ -427,8 +423,7 @@ Partial Public Class FrmMuhasebeFis
             ' Ctrl and the numpad star copy the value of the focused column from the row directly
             ' above into the focused row. The first row has no row above and is left as it is.
             If e.KeyCode = Keys.Multiply AndAlso e.Control = True AndAlso GridViewMuhFisKalemleri.FocusedRowHandle > 0 Then
-                Dim AktifSatir As Integer
-                AktifSatir = GridViewMuhFisKalemleri.FocusedRowHandle
+                Dim AktifSatir As Integer = GridViewMuhFisKalemleri.FocusedRowHandle
                 GridViewMuhFisKalemleri.SetFocusedRowCellValue(GridViewMuhFisKalemleri.FocusedColumn, GridViewMuhFisKalemleri.GetRowCellValue(AktifSatir - 1, GridViewMuhFisKalemleri.FocusedColumn))
             End If
             ' Home moves to the first visible column, rather than the first defined column.

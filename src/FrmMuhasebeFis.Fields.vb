@@ -199,7 +199,7 @@ Partial Public Class FrmMuhasebeFis
                 ' Only rows that have an account code receive the value. Rows with a blank account
                 ' are left as they are.
                 For i As Integer = 0 To GridViewMuhFisKalemleri.DataRowCount - 1
-                    Dim MuhKod As String = (GridViewMuhFisKalemleri.GetRowCellValue(i, "MUHHARMUHKOD")).ToString.Trim
+                    Dim MuhKod As String = GridViewMuhFisKalemleri.GetRowCellValue(i, "MUHHARMUHKOD").ToString.Trim
                     If MuhKod <> "" Then
                         GridViewMuhFisKalemleri.SetRowCellValue(i, Kolon, Deger)
                     End If
@@ -312,7 +312,7 @@ Partial Public Class FrmMuhasebeFis
                             If Msg.Sor(deger & " Nolu Muhasebe Hesabı Bulunamadı." & vbNewLine & "Yeni Hesap Oluşturmak İster misiniz ...", True) = Windows.Forms.DialogResult.OK Then
                                 Dim FrmMuh As New FrmMuhasebeKarti()
                                 FrmMuh.YeniMuhasebeHesap()
-                                FrmMuh.txtmuhkod.Text = deger.ToString
+                                FrmMuh.txtmuhkod.Text = deger
                                 FrmMuh.ShowDialog()
                                 ' Leaves without validation or AltTopla, so the typed text stays
                                 ' in the cell while the new-account form is open.
@@ -347,8 +347,8 @@ Partial Public Class FrmMuhasebeFis
                 Case "MUHHARBORC"
                     ' The cell already holds the new value when this event fires, so Borc is the
                     ' amount just entered. A blank cell counts as 0.
-                    Dim Borc As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString)
-                    Dim Alacak As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString)
+                    Dim Borc As Decimal = If(GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC").ToString = "", 0, GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC").ToString)
+                    Dim Alacak As Decimal = If(GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK").ToString = "", 0, GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK").ToString)
                     If deger = "" Then
                         deger = 0
                     End If
@@ -364,8 +364,8 @@ Partial Public Class FrmMuhasebeFis
                     End If
                     Exit Select
                 Case "MUHHARALACAK"
-                    Dim Alacak As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK")).ToString)
-                    Dim Borc As Decimal = If((GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString = "", 0, (GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC")).ToString)
+                    Dim Alacak As Decimal = If(GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK").ToString = "", 0, GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARALACAK").ToString)
+                    Dim Borc As Decimal = If(GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC").ToString = "", 0, GridViewMuhFisKalemleri.GetRowCellValue(e.RowHandle, "MUHHARBORC").ToString)
                     If deger = "" Then
                         deger = 0
                     End If

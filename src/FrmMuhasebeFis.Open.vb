@@ -79,7 +79,7 @@ Partial Public Class FrmMuhasebeFis
 
             ' The layout key joins the form name and voucher type number, so each voucher type
             ' keeps its own grid layout.
-            Lay.EventObject(GridViewMuhFisKalemleri, Name.ToString & TipFis.MUHFTNO)
+            Lay.EventObject(GridViewMuhFisKalemleri, Name & TipFis.MUHFTNO)
 
             AltTopla()
             txtmuhfistar.Focus()
@@ -179,7 +179,7 @@ Partial Public Class FrmMuhasebeFis
                 ' the trailing blanks.
                 GridViewMuhFisKalemleri.FocusedRowHandle = 0
                 AltTopla()
-                Lay.EventObject(GridViewMuhFisKalemleri, Name.ToString & TipFis.MUHFTNO)
+                Lay.EventObject(GridViewMuhFisKalemleri, Name & TipFis.MUHFTNO)
                 txtmuhfistar.Focus()
             Else
                 Dr.Close()

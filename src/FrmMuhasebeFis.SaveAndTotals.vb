@@ -205,8 +205,7 @@ Partial Public Class FrmMuhasebeFis
 
                 ' The first result holds the reference number and document number assigned by the
                 ' insert. They are shown on the form only after the commit.
-                Dim _RESULT As New List(Of Obredex.Data.Eta.Manage.ManageMuhasebe.IResult)
-                _RESULT = Muhasebe.InsertMuhasebeFis(_FIS)
+                Dim _RESULT As List(Of Obredex.Data.Eta.Manage.ManageMuhasebe.IResult) = Muhasebe.InsertMuhasebeFis(_FIS)
                 ' The commit happens before any UI work. An exception after this point still
                 ' reaches the Catch below, where the rollback attempt fails and that failure is
                 ' swallowed.
@@ -250,8 +249,6 @@ Partial Public Class FrmMuhasebeFis
             Dim MuhKod As String = ""
             If GridViewMuhFisKalemleri.FocusedRowHandle >= 0 Then
                 MuhKod = GridViewMuhFisKalemleri.GetFocusedRowCellValue("MUHHARMUHKOD").ToString.Trim
-            Else
-                MuhKod = ""
             End If
             UserMuhasebeAlt1.Getir(MuhKod)
         Catch ex As Exception
