@@ -134,7 +134,7 @@ Public Class ListeTests
         Assert.Equal(7.5D, Hucre(Kalemler, Yeni, "Borç"))
         Assert.Empty(Mesajlar)
 
-        ' Issue 19.4: a list query that fails is reported, not dropped.
+        ' A list query that fails is reported, not dropped.
         Islemler.SirketName = "YOKSIRKET"
         Frm.btnYenile.PerformClick()
         Assert.Single(Mesajlar)
@@ -178,9 +178,9 @@ Public Class ListeTests
         ' The sub-accounts switch is on when the ledger opens.
         Assert.Equal({-30.5D, 19.5D, 119.75D}, Bakiyeler(Frm))
         Assert.Equal("120.01", Frm.GridView1.GetRowCellValue(1, "MUHHARMUHKOD").ToString.Trim)
-        ' Issue 12.4: "Fiş No" shows each line's voucher number.
+        ' "Fiş No" shows each line's voucher number.
         Assert.Equal({"2", "3", "1"}, Enumerable.Range(0, 3).Select(Function(r) Frm.GridView1.GetRowCellValue(r, "MUHHARNO").ToString.Trim).ToArray)
-        ' Issue 15: "Yevmiye No" shows each line's voucher yevmiye number.
+        ' "Yevmiye No" shows each line's voucher yevmiye number.
         Assert.Equal({"12", "13", "11"}, Enumerable.Range(0, 3).Select(Function(r) Frm.GridView1.GetRowCellValue(r, "MUHHARYEVNO").ToString).ToArray)
         Assert.Equal("120", Frm.txtmuhkod.Text)
         Assert.Equal("ALICILAR", Frm.txtmuhadi.Text)
@@ -244,7 +244,7 @@ Public Class ListeTests
         Assert.Empty(Mesajlar)
     End Sub
 
-    ''' <summary>Issue 12.3: Main shows a bad argument's error and runs no form that closed itself.</summary>
+    ''' <summary>Main shows a bad argument's error and runs no form that closed itself.</summary>
     <Fact>
     Public Sub MainHatayiGosterirKapananFormuCalistirmaz()
         EvteVo.My.MySettings.Default("ConnectionString") = Islemler.Command.Connection.ConnectionString

@@ -107,10 +107,10 @@ Public Class MuhasebeFisTests
         Assert.Equal("MAKBUZ", Yeni(2).txtmuhfisbeltur.Text)
     End Sub
 
-    ''' <summary>Issue 8c: the wildcard search used to check the typed text and clear the cell.</summary>
+    ''' <summary>The wildcard search used to check the typed text and clear the cell.</summary>
     <Fact>
     Public Sub HesapKoduTamKodlaVeYildizliAramaylaBulunur()
-        ' Issue 19.3: a pool of three, which the lookups used up by leaving their connections open.
+        ' A pool of three, which the lookups used up by leaving their connections open.
         ObredexCommon.Islemler.Command.Connection.Close()
         ObredexCommon.Islemler.Command.Connection = New SqlClient.SqlConnection(ObredexCommon.Islemler.Command.Connection.ConnectionString & ";Max Pool Size=3;Connect Timeout=1")
         ObredexCommon.Islemler.Command.Connection.Open()
@@ -178,7 +178,7 @@ Public Class MuhasebeFisTests
         Assert.Equal(0D, CDec(Tahsil.txtalacakfark.EditValue))
         Assert.Empty(Mesajlar)
 
-        ' Issue 12.1: Tahsil hides Borç, Mahsup shows it again, in one form and in the next one.
+        ' Tahsil hides Borç, Mahsup shows it again, in one form and in the next one.
         Dim Borc As Func(Of EvteVo.FrmMuhasebeFis, Boolean) = Function(F) F.GridViewMuhFisKalemleri.Columns("MUHHARBORC").Visible
         Assert.False(Borc(Tahsil))
         For Each Tip As Integer In {1, 2, 1}
@@ -234,7 +234,7 @@ Public Class MuhasebeFisTests
         Assert.Equal(0, Sayi("SIRKETLOG"))
     End Sub
 
-    ''' <summary>Issue 8b: Yeni gives the user's own level, which the save used to refuse.</summary>
+    ''' <summary>Yeni gives the user's own level, which the save used to refuse.</summary>
     <Fact>
     Public Sub KaydedilenFisEskiIleGeriGelir()
         Dim Frm As EvteVo.FrmMuhasebeFis = Yeni(1)
@@ -283,7 +283,7 @@ Public Class MuhasebeFisTests
         Eski(99)
         Assert.Equal("Fiş Kaydı Bulunamadı ...", Mesajlar.Last())
 
-        ' Issue 19.1: a line holding both amounts, as an imported line may, is saved as their
+        ' A line holding both amounts, as an imported line may, is saved as their
         ' difference, so the saved voucher balances as the form's totals did.
         Dim Iki As EvteVo.FrmMuhasebeFis = Yeni(1)
         Yaz(Iki, 0, "MUHHARMUHKOD", "600")
@@ -325,7 +325,7 @@ Public Class MuhasebeFisTests
         Assert.Equal("4", Frm.txtmuhfisrefno.Text)
         Assert.Equal(400D, CDec(Frm.txtborctop.EditValue))
 
-        ' Unsaved edits, in a line (issue 12.2) or in the header: a declined question keeps the voucher.
+        ' Unsaved edits, in a line or in the header: a declined question keeps the voucher.
         Yaz(Frm, 0, "MUHHARACIKLAMA", "Y")
         Cevap = DialogResult.Cancel
         Frm.btnilk.PerformClick()
@@ -342,7 +342,7 @@ Public Class MuhasebeFisTests
         Assert.Equal("4", Frm.txtmuhfisrefno.Text)
     End Sub
 
-    ''' <summary>Issue 8d: the currency type's second button used to open the picker like the first.</summary>
+    ''' <summary>The currency type's second button used to open the picker like the first.</summary>
     <Fact>
     Public Sub DovizBilgileriHesabiOlanKalemlereUygulanir()
         Dim Frm As EvteVo.FrmMuhasebeFis = Yeni(1)
@@ -405,7 +405,7 @@ Public Class MuhasebeFisTests
         Assert.Empty(Mesajlar)
     End Sub
 
-    ''' <summary>Issue 8f: the delete button's handler used to be empty.</summary>
+    ''' <summary>The delete button's handler used to be empty.</summary>
     <Fact>
     Public Sub FisSilinirYeniFisAcilir()
         Kayitli(1, 100D)
