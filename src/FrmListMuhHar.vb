@@ -10,7 +10,6 @@ Public Class FrmListMuhHar
     End Class
     Public Result As New List(Of IResult)
     Dim FormDialog As Boolean = False
-    Dim con As New ObredexCommon.Obredex.Convert
     Dim Msg As New ObredexCommon.Obredex.Editors.Messages
     Dim Yetki As New ObredexCommon.Obredex.Yetki.Controls(KulInfo.KULYETKIKOD, Command)
 
