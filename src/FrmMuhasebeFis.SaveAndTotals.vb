@@ -62,7 +62,7 @@ Partial Public Class FrmMuhasebeFis
             Komut.Connection = Baglan
             Dim intSayi As Integer = 0
             Dim Control As New ObredexCommon.Obredex.Data.Eta.Controls(Komut)
-            Dim intRefNo As String
+            Dim intRefNo As Integer
             Dim Transaction As SqlTransaction
             ' Every account code is checked before any transaction starts, so a bad code never
             ' leaves partial writes. Rows with a blank code are skipped and not counted. On the
