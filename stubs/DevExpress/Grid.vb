@@ -29,6 +29,7 @@ Namespace DevExpress.XtraGrid
         Inherits DataGridView
         Friend Owner As GridControl
         Private _passed As Keys = Keys.None
+        Private _noEditor As Boolean
 
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
             If Owner.View IsNot Nothing AndAlso Owner.View.CellButtonKey(keyData) Then Return True
@@ -53,6 +54,21 @@ Namespace DevExpress.XtraGrid
         Protected Overrides Sub OnKeyDown(e As KeyEventArgs)
             If e.KeyData = _passed Then _passed = Keys.None Else Owner.RaiseKeys(e, False)
             If Not e.Handled Then MyBase.OnKeyDown(e)
+        End Sub
+
+        ''' <summary>As on DevExpress's grid, a keystroke held with Ctrl (and not Alt) opens no cell editor, nor does a key going up.</summary>
+        Protected Overrides Function ProcessKeyEventArgs(ByRef m As Message) As Boolean
+            Const WM_KEYUP As Integer = &H101
+            _noEditor = m.Msg = WM_KEYUP OrElse (ModifierKeys And (Keys.Control Or Keys.Alt)) = Keys.Control
+            Try
+                Return MyBase.ProcessKeyEventArgs(m)
+            Finally
+                _noEditor = False
+            End Try
+        End Function
+
+        Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
+            If _noEditor Then e.Cancel = True Else MyBase.OnCellBeginEdit(e)
         End Sub
     End Class
 

@@ -145,6 +145,24 @@ Public Class MuhasebeFisTests
         Assert.Empty(Mesajlar)
     End Sub
 
+    ''' <summary>Ctrl and the numpad star in a line's cell take the value of the line above; on the first line nothing changes.</summary>
+    <Fact>
+    Public Sub CtrlYildizUstSatirinDegeriniAlir()
+        Dim Frm As EvteVo.FrmMuhasebeFis = Yeni(1)
+        Yaz(Frm, 0, "MUHHARACIKLAMA", "Bes a")
+        Yaz(Frm, 1, "MUHHARACIKLAMA", "Bes b")
+        Dim Tus As Action(Of Integer) = Sub(Satir)
+                                            Frm.GridViewMuhFisKalemleri.FocusedRowHandle = Satir
+                                            Frm.GridViewMuhFisKalemleri.FocusedColumn = Frm.GridViewMuhFisKalemleri.Columns.ColumnByFieldName("MUHHARACIKLAMA")
+                                            GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Frm.GridControl1.Controls(0), {New KeyEventArgs(Keys.Control Or Keys.Multiply)})
+                                        End Sub
+        Tus(1)
+        Assert.Equal("Bes a", Hucre(Frm, 1, "MUHHARACIKLAMA"))
+        Tus(0)
+        Assert.Equal("Bes a", Hucre(Frm, 0, "MUHHARACIKLAMA"))
+        Assert.Empty(Mesajlar)
+    End Sub
+
     <Fact>
     Public Sub ToplamlarVeFarklarFisTipineGore()
         Dim Frm As EvteVo.FrmMuhasebeFis = Yeni(1)
