@@ -1,5 +1,4 @@
 Imports System.Data.SqlClient
-Imports System.Reflection
 Imports DevExpress.XtraGrid
 Imports DevExpress.XtraGrid.Views.Grid
 Imports ObredexCommon
@@ -24,11 +23,6 @@ Public Class ListeTests
             Return Sonuc(0).RefNo
         End Using
     End Function
-
-    ''' <summary>Raises the control's KeyDown as a key press would.</summary>
-    Private Shared Sub Tus(Kontrol As Control, Tus As Keys)
-        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Kontrol, {New KeyEventArgs(Tus)})
-    End Sub
 
     ''' <summary>The value the view shows under the column captioned Baslik.</summary>
     Private Shared Function Hucre(View As GridView, Satir As Integer, Baslik As String) As Decimal

@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports ObredexCommon.Obredex.Enums
 Imports ObredexCommon.Obredex.Editors
 
@@ -151,14 +150,14 @@ Public Class MuhasebeFisTests
         Dim Frm As EvteVo.FrmMuhasebeFis = Yeni(1)
         Yaz(Frm, 0, "MUHHARACIKLAMA", "Bes a")
         Yaz(Frm, 1, "MUHHARACIKLAMA", "Bes b")
-        Dim Tus As Action(Of Integer) = Sub(Satir)
-                                            Frm.GridViewMuhFisKalemleri.FocusedRowHandle = Satir
-                                            Frm.GridViewMuhFisKalemleri.FocusedColumn = Frm.GridViewMuhFisKalemleri.Columns.ColumnByFieldName("MUHHARACIKLAMA")
-                                            GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Frm.GridControl1.Controls(0), {New KeyEventArgs(Keys.Control Or Keys.Multiply)})
-                                        End Sub
-        Tus(1)
+        Dim CtrlYildiz As Action(Of Integer) = Sub(Satir)
+                                                   Frm.GridViewMuhFisKalemleri.FocusedRowHandle = Satir
+                                                   Frm.GridViewMuhFisKalemleri.FocusedColumn = Frm.GridViewMuhFisKalemleri.Columns.ColumnByFieldName("MUHHARACIKLAMA")
+                                                   Tus(Frm.GridControl1.Controls(0), Keys.Control Or Keys.Multiply)
+                                               End Sub
+        CtrlYildiz(1)
         Assert.Equal("Bes a", Hucre(Frm, 1, "MUHHARACIKLAMA"))
-        Tus(0)
+        CtrlYildiz(0)
         Assert.Equal("Bes a", Hucre(Frm, 0, "MUHHARACIKLAMA"))
         Assert.Empty(Mesajlar)
     End Sub
@@ -405,7 +404,7 @@ Public Class MuhasebeFisTests
         Dim Frm As EvteVo.FrmMuhasebeFis = Yeni(2)
         Assert.True(Frm.txtmuhfiskasakod.Visible)
         Assert.False(Frm.GridColumn3.Visible)
-        Dim Enter As Action = Sub() GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Frm.txtmuhfiskasakod, {New KeyEventArgs(Keys.Enter)})
+        Dim Enter As Action = Sub() Tus(Frm.txtmuhfiskasakod, Keys.Enter)
         Frm.txtmuhfiskasakod.Text = "k01"
         Enter()
         Assert.Equal("K01", Frm.txtmuhfiskasakod.Text)

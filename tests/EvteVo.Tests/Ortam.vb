@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Net
+Imports System.Reflection
 Imports System.Net.Sockets
 Imports DevExpress.XtraEditors
 Imports ObredexCommon
@@ -21,6 +22,11 @@ Public MustInherit Class Ortam
     Protected Mesajlar As New List(Of String)
     ''' <summary>The answer every message box gives.</summary>
     Protected Cevap As DialogResult = DialogResult.OK
+
+    ''' <summary>Raises the control's KeyDown as a key press would.</summary>
+    Protected Shared Sub Tus(Kontrol As Control, Tus As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Kontrol, {New KeyEventArgs(Tus)})
+    End Sub
 
     Protected Sub New()
         Dim Dinle As New TcpListener(IPAddress.Loopback, 0)
