@@ -34,7 +34,7 @@ Namespace DevExpress.XtraGrid
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
             If Owner.View IsNot Nothing AndAlso Owner.View.CellButtonKey(keyData) Then Return True
             If keyData = Keys.Escape AndAlso IsCurrentCellInEditMode Then
-                CancelEdit() : EndEdit()
+                CancelEdit() : EndEdit() : Focus()
                 Return True
             End If
             Return MyBase.ProcessCmdKey(msg, keyData)
@@ -65,6 +65,13 @@ Namespace DevExpress.XtraGrid
             Finally
                 _noEditor = False
             End Try
+        End Function
+
+        ''' <summary>As on Windows, a character typed with Ctrl held (and not Alt) does not reach the open cell editor.</summary>
+        Protected Overrides Function ProcessKeyPreview(ByRef m As Message) As Boolean
+            Const WM_CHAR As Integer = &H102
+            If m.Msg = WM_CHAR AndAlso Not Char.IsControl(ChrW(m.WParam.ToInt32())) AndAlso (ModifierKeys And (Keys.Control Or Keys.Alt)) = Keys.Control Then Return True
+            Return MyBase.ProcessKeyPreview(m)
         End Function
 
         Protected Overrides Sub OnCellBeginEdit(e As DataGridViewCellCancelEventArgs)
